@@ -1,0 +1,57 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents ShowCTAColorsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NamesToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WardNumberbyPrecinctToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents Button13 As System.Windows.Forms.Button
+    Friend WithEvents Button12 As System.Windows.Forms.Button
+    Friend WithEvents Button11 As System.Windows.Forms.Button
+    Friend WithEvents Button10 As System.Windows.Forms.Button
+    Friend WithEvents chkGenderOffender As System.Windows.Forms.CheckBox
+    Friend WithEvents chkGenderVictim As System.Windows.Forms.CheckBox
+    Friend WithEvents chkRaceOffender As System.Windows.Forms.CheckBox
+    Friend WithEvents chkRaceVictim As System.Windows.Forms.CheckBox
+    Friend WithEvents lblPopValue As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents TrackBar1 As System.Windows.Forms.TrackBar
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents trkEventBaseColor As System.Windows.Forms.TrackBar
+    Friend WithEvents tckCensusFact As System.Windows.Forms.TrackBar
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SaveImageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SHelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReferencesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SeeLastSelectionCodesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Button14 As System.Windows.Forms.Button
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents NamesToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AdjustToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents btnRetrieveFactor As System.Windows.Forms.Button
+    Friend WithEvents trkCensusFactors2 As System.Windows.Forms.TrackBar
+    Friend WithEvents Button15 As System.Windows.Forms.Button
+    Friend WithEvents tvwCensusFactors As System.Windows.Forms.TreeView
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents pnlLegend As System.Windows.Forms.Panel
+    Friend WithEvents lblLegendBase As System.Windows.Forms.Label
+    Friend WithEvents lblLegendMax As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents ShowLegendToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LimitByLocationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LocationCoordinateMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HoodDropDown As System.Windows.Forms.ToolStripMenuItem
+End Class
