@@ -45,6 +45,7 @@ Partial Public Class frmMain
         ' set colors for bullets on map
         RaceColorWhite = RGB(MapPrefs.MapColorWhite(0), MapPrefs.MapColorWhite(1), MapPrefs.MapColorWhite(2))
         RaceColorBlack = RGB(MapPrefs.MapColorBlack(0), MapPrefs.MapColorBlack(1), MapPrefs.MapColorBlack(2))
+        RaceColorLatino = RGB(MapPrefs.MapColorLatino(0), MapPrefs.MapColorLatino(1), MapPrefs.MapColorLatino(2))
         RaceColorOther = RGB(MapPrefs.MapColorOther(0), MapPrefs.MapColorOther(1), MapPrefs.MapColorOther(2))
         RaceColorMissing = RGB(MapPrefs.MapColorMissing(0), MapPrefs.MapColorMissing(1), MapPrefs.MapColorMissing(2))
 

@@ -260,7 +260,7 @@ skip1:
         For SELFIEL = 0 To tvwFilter.Nodes.Item(ELIM).Nodes.Count - 1
             If tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Checked = True Then
                 If flgStart = False Then
-                    ' VICAGE, SXRAC2 and WEAPON take the whole node Name with no prefix removed,
+                    ' VICAGE, OFN1AGE, SXRAC2 and WEAPON take the whole node Name with no prefix removed,
                     ' so these nodes must be named with the bare value itself.
                     SearchString = SearchString & " and (VICAGE = " & tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Name
                     flgStart = True
@@ -340,10 +340,10 @@ skip_priorvic:
         For SELFIEL = 0 To tvwFilter.Nodes.Item(ELIM).Nodes.Count - 1
             If tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Checked = True Then
                 If flgStart = False Then
-                    SearchString = SearchString & " and (OFN1AGE = " & tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Name.ToString.Substring(4)
+                    SearchString = SearchString & " and (OFN1AGE = " & tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Name
                     flgStart = True
                 Else
-                    SearchString = SearchString & " or OFN1AGE = " & tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Name.ToString.Substring(4)
+                    SearchString = SearchString & " or OFN1AGE = " & tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Name
                 End If
             End If
         Next
@@ -490,8 +490,8 @@ skip_WEAPON:
     Private Sub showSelected(ByVal bWholepath As Boolean)
 
         Dim j As Integer
-        ' Nothing is drawn when maxrows is below 1, for example after an empty result.
-        For j = 1 To maxrows
+        ' Nothing is drawn when maxrows is below 0, that is after an empty result.
+        For j = 0 To maxrows
             Call ShowEvents(j) 'Calling the showEvents subroutine based on shape values
         Next j
     End Sub

@@ -173,38 +173,36 @@ Partial Public Class frmMain
             txtCurrentHomicide.Text = txtCurrentHomicide.Text & "Victim:" & vbCrLf
             txtCurrentHomicide.Text = txtCurrentHomicide.Text & "Offendor1:" & vbCrLf
 
-            Dim nClass As Integer = tvwEvents.Nodes.Add("Event#" & dHNbr & ":" & Lookup.arrMonths(dINJMONTH).ToString).Index
+            Dim nClass As Integer = tvwEvents.Nodes.Add("Event#" & dHNbr & ":" & Lookup.arrMonths(dINJMONTH - 1).ToString).Index
             tvwEvents.Nodes(nClass).Nodes.Add("Event")
             tvwEvents.Nodes(nClass).Nodes.Add("Victim")
             tvwEvents.Nodes(nClass).Nodes.Add("Offendor")
             tvwEvents.Nodes(nClass).ToolTipText = dYOrdinate & "," & dXOrdinate & ",(" & Lookup.arrCommunityArea(dComunityArea) & ")," & dHNbr & ""
-            ' Nodes(iCurrentRow - 1) must be the node added just above, so this holds only while
-            ' the tree starts empty and rows are shown in order from 1. Child 0 is Event, 1 is
-            ' Victim and 2 is Offendor, so Lon and Lat go under the Offendor node.
-            tvwEvents.Nodes(iCurrentRow - 1).Nodes(2).Nodes.Add("Lon:" & dXOrdinate)
-            tvwEvents.Nodes(iCurrentRow - 1).Nodes(2).Nodes.Add("Lat:" & dYOrdinate)
+            ' Child 0 is Event, 1 is Victim and 2 is Offendor, so Lon and Lat go under the Offendor node.
+            tvwEvents.Nodes(nClass).Nodes(2).Nodes.Add("Lon:" & dXOrdinate)
+            tvwEvents.Nodes(nClass).Nodes(2).Nodes.Add("Lat:" & dYOrdinate)
 
 
-            tvwEvents.Nodes(iCurrentRow - 1).Nodes(0).Nodes.Add("Type:" & Lookup.arrSyndrome(dInjuryType).ToString)
-            tvwEvents.Nodes(iCurrentRow - 1).Nodes(0).Nodes.Add("Location:" & Lookup.arrPlace(ilocation))
-            tvwEvents.Nodes(iCurrentRow - 1).Nodes(0).Nodes.Add("Relationship:" & Lookup.arrRelation(iRelationship))
-            tvwEvents.Nodes(iCurrentRow - 1).Nodes(0).Nodes.Add("Weapon:" & Lookup.arrWeapons(dWeapon))
-            tvwEvents.Nodes(iCurrentRow - 1).Nodes(0).Nodes.Add("Community:" & Lookup.arrCommunityArea(dComunityArea))
+            tvwEvents.Nodes(nClass).Nodes(0).Nodes.Add("Type:" & Lookup.arrSyndrome(dInjuryType).ToString)
+            tvwEvents.Nodes(nClass).Nodes(0).Nodes.Add("Location:" & Lookup.arrPlace(ilocation))
+            tvwEvents.Nodes(nClass).Nodes(0).Nodes.Add("Relationship:" & Lookup.arrRelation(iRelationship))
+            tvwEvents.Nodes(nClass).Nodes(0).Nodes.Add("Weapon:" & Lookup.arrWeapons(dWeapon))
+            tvwEvents.Nodes(nClass).Nodes(0).Nodes.Add("Community:" & Lookup.arrCommunityArea(dComunityArea))
 
-            tvwEvents.Nodes(iCurrentRow - 1).Nodes(1).Nodes.Add("Age:" & Lookup.AgeRange(vicAge))
-            tvwEvents.Nodes(iCurrentRow - 1).Nodes(1).Nodes.Add("Sex:" & Lookup.arrGender(vicSex))
-            tvwEvents.Nodes(iCurrentRow - 1).Nodes(1).Nodes.Add("Race:" & Lookup.arrRace(vicRace))
-            tvwEvents.Nodes(iCurrentRow - 1).Nodes(1).Nodes.Add("Domestive relationship:" & Lookup.arrDomestic(dDomestic))
-            tvwEvents.Nodes(iCurrentRow - 1).Nodes(1).Nodes.Add("Prior Offense:" & Lookup.arrORecord(pvic))
+            tvwEvents.Nodes(nClass).Nodes(1).Nodes.Add("Age:" & Lookup.AgeRange(vicAge))
+            tvwEvents.Nodes(nClass).Nodes(1).Nodes.Add("Sex:" & Lookup.arrGender(vicSex))
+            tvwEvents.Nodes(nClass).Nodes(1).Nodes.Add("Race:" & Lookup.arrRace(vicRace))
+            tvwEvents.Nodes(nClass).Nodes(1).Nodes.Add("Domestive relationship:" & Lookup.arrDomestic(dDomestic))
+            tvwEvents.Nodes(nClass).Nodes(1).Nodes.Add("Prior Offense:" & Lookup.arrORecord(pvic))
 
 
-            tvwEvents.Nodes(iCurrentRow - 1).Nodes(2).Nodes.Add("Age:" & Lookup.AgeRange(of01age))
-            tvwEvents.Nodes(iCurrentRow - 1).Nodes(2).Nodes.Add("Sex:" & Lookup.arrGender(of01Sex))
-            tvwEvents.Nodes(iCurrentRow - 1).Nodes(2).Nodes.Add("Race:" & Lookup.arrRace(of01Race))
-            tvwEvents.Nodes(iCurrentRow - 1).Nodes(2).Nodes.Add("Prior Offenses:" & Lookup.arrORecord(pof01))
-            tvwEvents.Nodes(iCurrentRow - 1).Nodes(2).Nodes.Add("Sex-Race offendor 2:" & Lookup.arrSexRace(sexRac1))
-            tvwEvents.Nodes(iCurrentRow - 1).Nodes(2).Nodes.Add("Prior Offenses (offendero 2):" & Lookup.arrORecord(pof02))
-            tvwEvents.Nodes(iCurrentRow - 1).Nodes(2).Nodes.Add("Sex-Race offendor 3:" & Lookup.arrSexRace(sexRac3))
+            tvwEvents.Nodes(nClass).Nodes(2).Nodes.Add("Age:" & Lookup.AgeRange(of01age))
+            tvwEvents.Nodes(nClass).Nodes(2).Nodes.Add("Sex:" & Lookup.arrGender(of01Sex))
+            tvwEvents.Nodes(nClass).Nodes(2).Nodes.Add("Race:" & Lookup.arrRace(of01Race))
+            tvwEvents.Nodes(nClass).Nodes(2).Nodes.Add("Prior Offenses:" & Lookup.arrORecord(pof01))
+            tvwEvents.Nodes(nClass).Nodes(2).Nodes.Add("Sex-Race offendor 2:" & Lookup.arrSexRace(sexRac1))
+            tvwEvents.Nodes(nClass).Nodes(2).Nodes.Add("Prior Offenses (offendero 2):" & Lookup.arrORecord(pof02))
+            tvwEvents.Nodes(nClass).Nodes(2).Nodes.Add("Sex-Race offendor 3:" & Lookup.arrSexRace(sexRac3))
 
             lblStatus.Text = ""
 

@@ -22,7 +22,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub ColorToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ColorToolStripMenuItem2.Click
+    Private Sub ColorToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ColorToolStripMenuItem2.Click, ColorToolStripMenuItem3.Click
 
         Dim c As Color
         c = Me.getColor(ColorToolStripMenuItem2.BackColor)
@@ -72,7 +72,11 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub NamesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NamesToolStripMenuItem.Click
-        Me.ShowLayerInfo(Me.sfStreets, 9, MapPrefs.hndStreets, "street names")
+        If NamesToolStripMenuItem.CheckState = CheckState.Checked Then
+            Me.ShowLayerInfo(Me.sfStreets, 9, MapPrefs.hndStreets, "street names")
+        Else
+            Me.AxMap1.ClearLabels(MapPrefs.hndStreets)
+        End If
     End Sub
 
     Private Sub OpacityToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpacityToolStripMenuItem.Click
@@ -375,7 +379,7 @@ Partial Public Class frmMain
         pnlSaveSequenceDia.Visible = True
     End Sub
 
-    Private Sub chkUseScreenDims_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkUseScreenDims_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkUseScreenDims.CheckedChanged
         ' When checked, the typed width and height are disabled, and the image save uses the map
         ' control's client size instead.
         If chkUseScreenDims.CheckState = CheckState.Checked Then
@@ -392,7 +396,7 @@ Partial Public Class frmMain
         MsgBox(Me.lblStatus.Text, MsgBoxStyle.Information, "Status detail")
     End Sub
 
-    Private Sub chkJPG_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkJPG_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkJPG.CheckedChanged
         ' Only a box becoming checked clears the others, so at most one format stays ticked and
         ' unticking them triggers no further changes.
         If chkJPG.CheckState = CheckState.Checked Then
@@ -401,14 +405,14 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub chkBMP_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkBMP_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkBMP.CheckedChanged
         If chkBMP.CheckState = CheckState.Checked Then
             chkJPG.CheckState = CheckState.Unchecked
             chkGIF.CheckState = CheckState.Unchecked
         End If
     End Sub
 
-    Private Sub chkGIF_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkGIF_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkGIF.CheckedChanged
         If chkGIF.CheckState = CheckState.Checked Then
             chkBMP.CheckState = CheckState.Unchecked
             chkJPG.CheckState = CheckState.Unchecked
@@ -580,7 +584,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub NameToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NameToolStripMenuItem.Click
-        If Me.NamesToolStripMenuItem.CheckState = CheckState.Checked Then
+        If Me.NameToolStripMenuItem.CheckState = CheckState.Checked Then
 
             Me.ShowLayerInfo(Me.sfForests, 5, MapPrefs.hndForests, "none")
 
@@ -674,6 +678,18 @@ Partial Public Class frmMain
         GetRGB(c, MapPrefs.MapColorOther)
         Me.Button13.BackColor = c
         Me.setAllEventColors()
+    End Sub
+
+    Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
+        Dim c As Color
+        c = Me.getColor(Button14.BackColor)
+        GetRGB(c, MapPrefs.MapColorMissing)
+        Me.Button14.BackColor = c
+        Me.setAllEventColors()
+    End Sub
+
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
+        Me.Close()
     End Sub
 
     Private Sub tvwCensusFactors_NodeMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeNodeMouseClickEventArgs)

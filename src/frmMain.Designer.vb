@@ -518,16 +518,16 @@ Partial Class frmMain
         Me.ToolStripContainer1.TopToolStripPanel.Controls.Add(Me.ToolStrip1)
         'pnlSaveSequenceDia
         Me.pnlSaveSequenceDia.Controls.Add(Me.Button9)
-        Me.pnlSaveSequenceDia.Controls.Add(Me.CheckBox1)
-        Me.pnlSaveSequenceDia.Controls.Add(Me.CheckBox2)
-        Me.pnlSaveSequenceDia.Controls.Add(Me.CheckBox3)
+        Me.pnlSaveSequenceDia.Controls.Add(Me.chkGIF)
+        Me.pnlSaveSequenceDia.Controls.Add(Me.chkJPG)
+        Me.pnlSaveSequenceDia.Controls.Add(Me.chkBMP)
         Me.pnlSaveSequenceDia.Controls.Add(Me.Label20)
         Me.pnlSaveSequenceDia.Controls.Add(Me.Label21)
         Me.pnlSaveSequenceDia.Controls.Add(Me.Label22)
         Me.pnlSaveSequenceDia.Controls.Add(Me.Label23)
-        Me.pnlSaveSequenceDia.Controls.Add(Me.CheckBox4)
-        Me.pnlSaveSequenceDia.Controls.Add(Me.TextBox1)
-        Me.pnlSaveSequenceDia.Controls.Add(Me.TextBox2)
+        Me.pnlSaveSequenceDia.Controls.Add(Me.chkUseScreenDims)
+        Me.pnlSaveSequenceDia.Controls.Add(Me.txtSeqHeight)
+        Me.pnlSaveSequenceDia.Controls.Add(Me.txtSeqWidth)
         Me.pnlSaveSequenceDia.Controls.Add(Me.Button5)
         Me.pnlSaveSequenceDia.Controls.Add(Me.Button6)
         Me.pnlSaveSequenceDia.Controls.Add(Me.Label24)
@@ -666,7 +666,7 @@ Partial Class frmMain
         Me.Panel_Opacity.Controls.Add(Me.Button7)
         Me.Panel_Opacity.Controls.Add(Me.Button8)
         Me.Panel_Opacity.Controls.Add(Me.Label28)
-        Me.Panel_Opacity.Controls.Add(Me.TrackBar3)
+        Me.Panel_Opacity.Controls.Add(Me.trkopacity)
         Me.Panel_Opacity.Location = New System.Drawing.Point(254, 7)
         Me.Panel_Opacity.Name = "Panel_Opacity"
         Me.Panel_Opacity.Size = New System.Drawing.Size(244, 93)
@@ -1575,10 +1575,13 @@ Partial Class frmMain
         'MenuStrip1
         Me.MenuStrip1.Dock = System.Windows.Forms.DockStyle.None
         Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.SettingsToolStripMenuItem, Me.VisualizationsToolStripMenuItem, Me.SHelpToolStripMenuItem})
+        ' Mono keeps the top panel one row high, so the menu (unstretched, first by TabIndex) and both
+        ' tool strips share that row.
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
+        Me.MenuStrip1.Stretch = False
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(792, 24)
-        Me.MenuStrip1.TabIndex = 5
+        Me.MenuStrip1.TabIndex = 3
         Me.MenuStrip1.Text = "MenuStrip1"
         'FileToolStripMenuItem
         Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SaveImageToolStripMenuItem, Me.ToolStripSeparator9, Me.ExitToolStripMenuItem})
@@ -1743,10 +1746,12 @@ Partial Class frmMain
         Me.ShowToolStripMenuItem.Size = New System.Drawing.Size(140, 22)
         Me.ShowToolStripMenuItem.Text = "Show"
         'PrecinctNumbersToolStripMenuItem
+        Me.PrecinctNumbersToolStripMenuItem.CheckOnClick = True
         Me.PrecinctNumbersToolStripMenuItem.Name = "PrecinctNumbersToolStripMenuItem"
         Me.PrecinctNumbersToolStripMenuItem.Size = New System.Drawing.Size(204, 22)
         Me.PrecinctNumbersToolStripMenuItem.Text = "Precinct Numbers"
         'WardNumberbyPrecinctToolStripMenuItem
+        Me.WardNumberbyPrecinctToolStripMenuItem.CheckOnClick = True
         Me.WardNumberbyPrecinctToolStripMenuItem.Name = "WardNumberbyPrecinctToolStripMenuItem"
         Me.WardNumberbyPrecinctToolStripMenuItem.Size = New System.Drawing.Size(204, 22)
         Me.WardNumberbyPrecinctToolStripMenuItem.Text = "Ward Number (by Precinct)"
@@ -2121,7 +2126,7 @@ Partial Class frmMain
         'MainToolStrip
         Me.MainToolStrip.Dock = System.Windows.Forms.DockStyle.None
         Me.MainToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.btnGetData, Me.ToolStripSeparator7, Me.btnZoomIn, Me.btnZoomOut, Me.btnPan, Me.btnFullExtents, Me.ToolStripSeparator8, Me.ToolStripButton1, Me.btnSavePicture, Me.ToolStripDropDownButton1, Me.ToolStripSeparator1, Me.ToolStripDropDownButton2})
-        Me.MainToolStrip.Location = New System.Drawing.Point(3, 24)
+        Me.MainToolStrip.Location = New System.Drawing.Point(320, 0)
         Me.MainToolStrip.Name = "MainToolStrip"
         Me.MainToolStrip.Size = New System.Drawing.Size(208, 25)
         Me.MainToolStrip.TabIndex = 4
@@ -2359,7 +2364,7 @@ Partial Class frmMain
         'ToolStrip1
         Me.ToolStrip1.Dock = System.Windows.Forms.DockStyle.None
         Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripLabel1, Me.txtAnimRate, Me.ToolStripButton2, Me.ToolStripSeparator6, Me.ToolStripDropDownButton3})
-        Me.ToolStrip1.Location = New System.Drawing.Point(212, 24)
+        Me.ToolStrip1.Location = New System.Drawing.Point(540, 0)
         Me.ToolStrip1.Name = "ToolStrip1"
         Me.ToolStrip1.Size = New System.Drawing.Size(226, 25)
         Me.ToolStrip1.TabIndex = 6
