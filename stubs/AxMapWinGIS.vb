@@ -115,6 +115,7 @@ Namespace Global.AxMapWinGIS
 
         Public Sub New()
             DoubleBuffered = True
+            ResizeRedraw = True
             BackColor = Color.White
             Controls.Add(TipLabel)
         End Sub
@@ -371,11 +372,6 @@ Namespace Global.AxMapWinGIS
                     End If
                 Next
             End Using
-        End Sub
-
-        Protected Overrides Sub OnResize(ByVal e As EventArgs)
-            MyBase.OnResize(e)
-            Invalidate()
         End Sub
 
         ''' <summary>A click zooms in or out by two, keeping its point under the pointer; other modes start a drag.</summary>
