@@ -79,7 +79,9 @@ Partial Public Class frmMain
     Private CensusLookupList As New Collection
 
     ' ***************************  Directory Information   ***********************************
-    Public strSequenceLocation As String = strFilePath & "\exports"
+    ' Joined by Path.Combine: under Mono, GDI+ saves images to the path as given, with no
+    ' backslash mapping.
+    Public strSequenceLocation As String = IO.Path.Combine(strFilePath, "exports")
 
     '************************************ Special Properties ********************************
     Public strTableName As String = "Victims2"

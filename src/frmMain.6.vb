@@ -302,9 +302,9 @@ Partial Public Class frmMain
         End If
 
         ' One image per tick. intChunkCounter restarts at 0 on every animation start, so a rerun
-        ' overwrites seq0.jpg and onward. strSequenceLocation must end with a path separator.
+        ' overwrites seq0.jpg and onward inside the folder strSequenceLocation.
         If bSaveSequence Then
-            ExportImages(strSequenceLocation & "seq" & intChunkCounter & ".jpg")
+            ExportImages(IO.Path.Combine(strSequenceLocation, "seq" & intChunkCounter & ".jpg"))
             intChunkCounter += 1
         End If
     End Sub

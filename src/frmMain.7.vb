@@ -317,6 +317,7 @@ Partial Public Class frmMain
                 ' has been started.
                 If dblInterval > 0 Then
                     animTimer.Interval = dblInterval
+                    intChunkCounter = 0
                     animTimer.Start()
                     bAnimate = True
                 Else

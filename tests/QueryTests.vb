@@ -194,7 +194,7 @@ Public Class QueryTests
 
     <Fact>
     Public Sub SaveSequence_WritesAnImagePerTickInTheChosenFormatAndSize()
-        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName()) & "/"
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
         IO.Directory.CreateDirectory(folder)
         Using ui As New Ui()
             With ui.Main
@@ -215,6 +215,10 @@ Public Class QueryTests
                 For tick As Integer = 1 To 3
                     Ui.Raise(.animTimer, "OnTick", EventArgs.Empty)
                 Next
+                ' A rerun numbers its images from seq0 again.
+                .ToolStripButton2.PerformClick()
+                .animTimer.Stop()
+                Ui.Raise(.animTimer, "OnTick", EventArgs.Empty)
             End With
         End Using
         Dim files() As String = IO.Directory.GetFiles(folder, "seq*.jpg")
