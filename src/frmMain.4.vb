@@ -51,7 +51,7 @@ Partial Public Class frmMain
 
         GenderColorFemale = RGB(MapPrefs.MapColorFemale(0), MapPrefs.MapColorFemale(1), MapPrefs.MapColorFemale(2))
         GenderColorMale = RGB(MapPrefs.MapColorMale(0), MapPrefs.MapColorMale(1), MapPrefs.MapColorMale(2))
-        GenderColorMissing = RGB(MapPrefs.MapColorMale(0), MapPrefs.MapColorMale(1), MapPrefs.MapColorMale(2))
+        GenderColorMissing = RGB(MapPrefs.MapColorMissing(0), MapPrefs.MapColorMissing(1), MapPrefs.MapColorMissing(2))
     End Sub
     'get current list of historical marker events
     Private Sub GetHistoricalEvents()
@@ -181,7 +181,7 @@ Partial Public Class frmMain
                     NewColor(0) = 255
                     NewColor(1) = 255
                     NewColor(2) = 255
-                ElseIf decPercent > 0 Then
+                ElseIf decPercent >= 0 Then
                     NewColor(0) = Math.Abs(MapPrefs.MapPopColor(0) + decPercent)
                     NewColor(1) = Math.Abs(MapPrefs.MapPopColor(1) + decPercent)
                     NewColor(2) = Math.Abs(MapPrefs.MapPopColor(2) + decPercent)
@@ -237,14 +237,14 @@ Partial Public Class frmMain
                             NewColor(1) = 255
                             NewColor(2) = 255
                             decFillTransparancy = 1
-                        ElseIf decPercent > 0 Then
+                        ElseIf decPercent >= 0 Then
                             NewColor(0) = Math.Abs(MapPrefs.MapPopColor(0) + decPercent)
                             NewColor(1) = Math.Abs(MapPrefs.MapPopColor(1) + decPercent)
                             NewColor(2) = Math.Abs(MapPrefs.MapPopColor(2) + decPercent)
-                            ' Transparency grows a tenth per step. At 5 steps it is 0.5, and at 10
-                            ' steps (1000 above the threshold) it reaches 1, the same value capped
+                            ' Transparency grows a tenth per step. At 5 steps it is 0.5, and from 10
+                            ' steps (1000 above the threshold) it stays at 1, the same value capped
                             ' tracts get.
-                            decFillTransparancy = decPercent / 10
+                            decFillTransparancy = Math.Min(decPercent / 10, 1)
                         End If
 
                     Else
@@ -299,7 +299,7 @@ Partial Public Class frmMain
                     NewColor(0) = 255
                     NewColor(1) = 255
                     NewColor(2) = 255
-                ElseIf decPercent > 0 Then
+                ElseIf decPercent >= 0 Then
                     NewColor(0) = Math.Abs(MapPrefs.MapPopColor(0) + decPercent)
                     NewColor(1) = Math.Abs(MapPrefs.MapPopColor(1) + decPercent)
                     NewColor(2) = Math.Abs(MapPrefs.MapPopColor(2) + decPercent)
@@ -371,7 +371,7 @@ Partial Public Class frmMain
         intColor = RGB(MapPrefs.MapStreetColor(0), MapPrefs.MapStreetColor(1), MapPrefs.MapStreetColor(2))
         AxMap1.set_ShapeLayerLineColor(MapPrefs.hndStreets, intColor)
         AxMap1.set_ShapeLayerPointColor(MapPrefs.hndStreets, intColor)
-        AxMap1.set_ShapeLayerLineStipple(MapPrefs.hndSchoolDistricts, MapWinGIS.tkLineStipple.lsDoubleSolidPlusDash)
+        AxMap1.set_ShapeLayerLineStipple(MapPrefs.hndStreets, MapWinGIS.tkLineStipple.lsDoubleSolidPlusDash)
 
         intColor = RGB(MapPrefs.MapCTALineColor(0), MapPrefs.MapCTALineColor(1), MapPrefs.MapCTALineColor(2))
         AxMap1.set_ShapeLayerLineColor(MapPrefs.hndCTALines, intColor)
@@ -381,7 +381,7 @@ Partial Public Class frmMain
         intColor = RGB(MapPrefs.MapStreetColor(0), MapPrefs.MapStreetColor(1), MapPrefs.MapStreetColor(2))
         AxMap1.set_ShapeLayerLineColor(MapPrefs.hndStreets, intColor)
         AxMap1.set_ShapeLayerPointColor(MapPrefs.hndStreets, intColor)
-        AxMap1.set_ShapeLayerLineStipple(MapPrefs.hndSchoolDistricts, MapWinGIS.tkLineStipple.lsDoubleSolidPlusDash)
+        AxMap1.set_ShapeLayerLineStipple(MapPrefs.hndStreets, MapWinGIS.tkLineStipple.lsDoubleSolidPlusDash)
 
         intColor = RGB(MapPrefs.MapCensusTractsColor(0), MapPrefs.MapCensusTractsColor(1), MapPrefs.MapCensusTractsColor(2))
         AxMap1.set_ShapeLayerLineColor(MapPrefs.hndCensusTract, intColor)

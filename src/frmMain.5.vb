@@ -52,7 +52,7 @@ Partial Public Class frmMain
         blnLoaded(14) = sfCensusTracts.Open(strFilePath + "\maps\il031t1970.shp")
         blnLoaded(15) = sfCensusTracts.Open(strFilePath + "\maps\trct1980.shp")
 
-        For intIter = 1 To 14
+        For intIter = 1 To 15
             If blnLoaded(intIter) <> True Then
                 ' Lookup.ArrShapefiles is read with the same index as blnLoaded, so the two must
                 ' stay in the same order.
@@ -64,7 +64,7 @@ Partial Public Class frmMain
         ' the layer. Each added layer is placed above the earlier ones, so streets and the census
         ' aggregate sit on top of the polygon layers.
         MapPrefs.hndCity = Me.AxMap1.AddLayer(sfCity, True)
-        Me.AxMap1.LayerName(MapPrefs.hndCities) = "City Boundaries(" & sfCity.Filename & ")"
+        Me.AxMap1.LayerName(MapPrefs.hndCity) = "City Boundaries(" & sfCity.Filename & ")"
 
         MapPrefs.hndPrecincts = Me.AxMap1.AddLayer(sfPrecincts, True)
         Me.AxMap1.LayerName(MapPrefs.hndPrecincts) = "Precincts(" & sfPrecincts.Filename & ")"
@@ -97,10 +97,10 @@ Partial Public Class frmMain
         Me.AxMap1.LayerName(MapPrefs.hndCTAStations) = "CTA Train Stations(" & sfCTAStations.Filename & ")"
 
         MapPrefs.hndCTALines = AxMap1.AddLayer(sfCTALines, True)
-        Me.AxMap1.LayerName(MapPrefs.hndCTALines) = "CTA Lines (" & sfCTAStations.Filename & ")"
+        Me.AxMap1.LayerName(MapPrefs.hndCTALines) = "CTA Lines (" & sfCTALines.Filename & ")"
 
         MapPrefs.hndNeighborhoods = AxMap1.AddLayer(sfNeighborhoods, True)
-        Me.AxMap1.LayerName(MapPrefs.hndNeighborhoods) = "Neighborhoods(" & sfWards.Filename & ")"
+        Me.AxMap1.LayerName(MapPrefs.hndNeighborhoods) = "Neighborhoods(" & sfNeighborhoods.Filename & ")"
 
         MapPrefs.hndStreets = AxMap1.AddLayer(sfStreets, True)
         Me.AxMap1.LayerName(MapPrefs.hndStreets) = "Streets"
@@ -117,11 +117,12 @@ Partial Public Class frmMain
 
     Private Sub GetUserValues()
         UserQ = New Classes.UserQuery 'Set variables based on user provided data
-        ' Both years are required. If either is blank, UserQ keeps its defaults and only a warning
-        ' is shown. The raw text is stored without being checked as a number.
-        If txtStartYear.Text.Trim() <> "" And txtendYear.Text.Trim() <> "" Then
-            UserQ.YearStart = txtStartYear.Text
-            UserQ.YearEnd = txtendYear.Text
+        ' Both years are required as whole numbers. If either is blank or not a number, UserQ
+        ' keeps its defaults and only a warning is shown.
+        Dim intYearStart, intYearEnd As Integer
+        If Integer.TryParse(txtStartYear.Text, intYearStart) And Integer.TryParse(txtendYear.Text, intYearEnd) Then
+            UserQ.YearStart = intYearStart
+            UserQ.YearEnd = intYearEnd
         Else
             AnnounceWarning("Please supply both start and end year")
         End If
@@ -136,9 +137,9 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub Pulldata(ByVal sql As String)
+        Dim MyConnection As System.Data.OleDb.OleDbConnection
+        MyConnection = New System.Data.OleDb.OleDbConnection 'connection to data        
         Try
-            Dim MyConnection As System.Data.OleDb.OleDbConnection
-            MyConnection = New System.Data.OleDb.OleDbConnection 'connection to data        
             Dim ImportsCls As Boolean = False
             Call GetHistoricalEvents()
 
@@ -159,6 +160,7 @@ Partial Public Class frmMain
 
             MyConnection.Close()
         Catch
+            MyConnection.Close()
 
             MsgBox("There was a problem running your query. Please make sure you have selected at least 1 state and one item to display. If the problem persists plesae make sure the tornado files are in the right directory (reinstall if neccesary). Thanks!")
 
@@ -188,8 +190,8 @@ Partial Public Class frmMain
         Dim intMonthStart As Integer
         Dim intMonthEnd As Integer
 
-        ' UserQ is created in GetUserValues, which must run before this. The year values are
-        ' placed into the SQL unquoted.
+        ' UserQ is created in GetUserValues, which must run before this. The years are whole
+        ' numbers there, so they are placed into the SQL unquoted.
         If UserQ.YearStart.ToString.Trim() <> "" And UserQ.YearEnd.ToString.Trim() <> "" Then
             SearchString = "Select * from " & strTableName & " where INJYear >= " & UserQ.YearStart & " and INJYear <= " & UserQ.YearEnd
         Else
@@ -504,20 +506,21 @@ skip_WEAPON:
         Dim p As New MapWinGIS.Point
         ' FileMode.Create truncates an existing file, so the seek to the end below lands at
         ' position 0 and the file always starts empty.
-        fs = New FileStream(strFilePath & "coords3.txt", FileMode.Create, FileAccess.Write)
-        Dim strev As New StreamWriter(fs)
-        strev.BaseStream.Seek(0, SeekOrigin.End)       'Finding the end of a text file
-        For i = 0 To sfCensusTracts.NumShapes - 1
-            ' Each tract is written using its first vertex, not a centre point.
-            ptX = sfCensusTracts.Shape(i).Point(0).x 'Getting eventlat and eventlong from existing shapefile
-            ptY = sfCensusTracts.Shape(i).Point(0).y
-            sCoord = sfCensusTracts.CellValue(0, i)
-            ' Takes four characters starting at index 5 of the first attribute column, so
-            ' "abcde1234xyz" writes "1234". The value needs at least nine characters, or Substring
-            ' throws.
-            strev.WriteLine(ptX & "," & ptY & "," & sCoord.Substring(5, 4))
-        Next
-        strev.Close()  'End of file
+        fs = New FileStream(strFilePath & "\coords3.txt", FileMode.Create, FileAccess.Write)
+        ' Using closes the writer and the file even when a value below makes Substring throw.
+        Using strev As New StreamWriter(fs)
+            strev.BaseStream.Seek(0, SeekOrigin.End)       'Finding the end of a text file
+            For i = 0 To sfCensusTracts.NumShapes - 1
+                ' Each tract is written using its first vertex, not a centre point.
+                ptX = sfCensusTracts.Shape(i).Point(0).x 'Getting eventlat and eventlong from existing shapefile
+                ptY = sfCensusTracts.Shape(i).Point(0).y
+                sCoord = sfCensusTracts.CellValue(0, i)
+                ' Takes four characters starting at index 5 of the first attribute column, so
+                ' "abcde1234xyz" writes "1234". The value needs at least nine characters, or Substring
+                ' throws.
+                strev.WriteLine(ptX & "," & ptY & "," & sCoord.Substring(5, 4))
+            Next
+        End Using  'End of file
     End Sub
     Private Sub CleanMap()
         AxMap1.ClearDrawing(MapPrefs.hndDraw)

@@ -13,8 +13,8 @@ Partial Public Class frmMain
         Dim DotColor As UInteger
 
         ' Any failure here, such as a null field, a missing column or a code outside a Lookup
-        ' array's range, ends this row silently. The tree branch can then be left partly built,
-        ' and lblStatus is cleared only on success.
+        ' array's range, ends this row and lblStatus names it. The tree branch can then be left
+        ' partly built, and lblStatus is cleared on success.
         Try
             intZone = ds.Tables(strTableName).Rows(iCurrentRow).Item("CENTRACT")
 
@@ -207,6 +207,7 @@ Partial Public Class frmMain
             lblStatus.Text = ""
 
         Catch
+            lblStatus.Text = "Could not show record #" & iCurrentRow & ". Please check the data"
         End Try
     End Sub
 
@@ -266,7 +267,7 @@ Partial Public Class frmMain
     animTimer.Tick
         'Animate events
         If intAnimCounter > maxrows Then
-            intAnimCounter = 1
+            intAnimCounter = 0
             CleanMap()
         End If
 
@@ -275,10 +276,10 @@ Partial Public Class frmMain
             CleanMap()
             ShowEvents(intAnimCounter)
             If bKeepDrawing Then
-                ' Draws the rest of the current month or year group in one tick. When ShowEvents
-                ' reports the group ended, the next tick resumes after that row, and setting i
-                ' past maxrows ends the loop.
-                For i As Integer = intAnimCounter To maxrows
+                ' Draws the rest of the current month or year group in one tick, from the row after
+                ' the one just drawn. When ShowEvents reports the group ended, the next tick resumes
+                ' after that row, and setting i past maxrows ends the loop.
+                For i As Integer = intAnimCounter + 1 To maxrows
                     Me.ShowEvents(i)
                     If Not bKeepDrawing Then
                         intAnimCounter = i + 1
@@ -296,9 +297,9 @@ Partial Public Class frmMain
                 intAnimCounter += 1
             End If
         Else
-            ' The counter is incremented before drawing, so a fresh start at 0 shows row 1 first.
-            intAnimCounter += 1
+            ' The counter is incremented after drawing, so a fresh start at 0 shows row 0 first.
             ShowEvents(intAnimCounter)
+            intAnimCounter += 1
         End If
 
         ' One image per tick. intChunkCounter restarts at 0 on every animation start, so a rerun
@@ -423,6 +424,7 @@ Partial Public Class frmMain
             If Me.chkUseScreenDims.CheckState = CheckState.Unchecked Then
                 ' Non-numeric width or height text throws and lands in the Catch, which reports
                 ' the failure in lblStatus.
+                mapImage.Dispose()
                 mapImage = New Bitmap(CInt(Me.txtSeqWidth.Text.Trim()), CInt(Me.txtSeqHeight.Text.Trim()), pic)
             End If
 
@@ -445,6 +447,9 @@ Partial Public Class frmMain
             ' again, or Save fails.
             pic.ReleaseHdc(hDC)
             destGraphics.ReleaseHdc(DestDeviceContext)
+            pic.Dispose()
+            destGraphics.Dispose()
+            dialog.Dispose()
 
             Dim strImageFormat As ImageFormat
             ' JPEG is the fallback when no format box is checked.
@@ -459,6 +464,7 @@ Partial Public Class frmMain
             End If
 
             mapImage.Save(strFileName, strImageFormat)
+            mapImage.Dispose()
             lblStatus.Text = ""
 
         Catch
@@ -484,11 +490,15 @@ Partial Public Class frmMain
 
         pic.ReleaseHdc(hDC)
         destGraphics.ReleaseHdc(DestDeviceContext)
+        pic.Dispose()
+        destGraphics.Dispose()
 
         dialog.Filter = "Bitmap Format (*.bmp)|*.bmp|Emf Format (*.emf)|*.emf|Exif Format (*.exf)|*.exf|Gif Format (*.gif)|*.gif|Icon Format (*.Ico)|*.Ico|JPeg Format (*.jpg)|*.jpg|Png Format (*.png)|*.png|Tiff Format (*.tif)|*.tif|Wmf Format (*.wmf)|*.wmf"
 
         ' Cancelling discards the capture without saving.
         If dialog.ShowDialog(Me) <> Windows.Forms.DialogResult.OK Then
+            mapImage.Dispose()
+            dialog.Dispose()
             Exit Sub
         End If
 
@@ -522,6 +532,8 @@ Partial Public Class frmMain
         End Select
 
         mapImage.Save(dialog.FileName, imagefmt)
+        mapImage.Dispose()
+        dialog.Dispose()
     End Sub
 
 #End Region

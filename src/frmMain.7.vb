@@ -450,8 +450,10 @@ Partial Public Class frmMain
         Me.chk1990Census.Checked = False
         Me.chk2000Census.Checked = False
 
-        ' AddLayer returns a new handle. Storing it in MapPrefs.hndCensusTract makes later
-        ' opacity, visibility and colour calls act on the layer just added.
+        ' The previous year's layer is removed. AddLayer returns a new handle, and storing it in
+        ' MapPrefs.hndCensusTract makes later opacity, visibility and colour calls act on the
+        ' layer just added.
+        AxMap1.RemoveLayer(MapPrefs.hndCensusTract)
         MapPrefs.hndCensusTract = AxMap1.AddLayer(sfCensusTracts, True)
         Me.SetAllColors()
 
@@ -471,6 +473,7 @@ Partial Public Class frmMain
         Me.chk1990Census.Checked = False
         Me.chk2000Census.Checked = False
 
+        AxMap1.RemoveLayer(MapPrefs.hndCensusTract)
         MapPrefs.hndCensusTract = AxMap1.AddLayer(sfCensusTracts, True)
         Me.SetAllColors()
     End Sub
@@ -486,6 +489,7 @@ Partial Public Class frmMain
         End If
 
 
+        AxMap1.RemoveLayer(MapPrefs.hndCensusTract)
         MapPrefs.hndCensusTract = AxMap1.AddLayer(sfCensusTracts, True)
         Me.SetAllColors()
 
@@ -504,7 +508,9 @@ Partial Public Class frmMain
             Exit Sub
         End If
 
+        AxMap1.RemoveLayer(MapPrefs.hndCensusTract)
         MapPrefs.hndCensusTract = AxMap1.AddLayer(sfCensusTracts, True)
+        Me.SetAllColors()
 
         Me.chk1970Census.Checked = False
         Me.chk1980Census.Checked = False
@@ -543,11 +549,13 @@ Partial Public Class frmMain
         Dim intLayCount As Int16
         strLay = "Layers Visible:" & vbLf
 
-        For intLayCount = 0 To AxMap1.NumLayers
+        For intLayCount = 0 To AxMap1.NumLayers - 1
 
-            If AxMap1.get_LayerVisible(intLayCount) Then
+            ' Positions run from 0 below NumLayers; each is turned into its layer's handle, which
+            ' differs from the position once a census year has replaced its layer.
+            If AxMap1.get_LayerVisible(AxMap1.LayerHandle(intLayCount)) Then
                 ' Each visible layer is listed as its index, a dot and its name, one per line.
-                strLay = strLay & intLayCount & "." & AxMap1.get_LayerName(intLayCount) & vbLf
+                strLay = strLay & intLayCount & "." & AxMap1.get_LayerName(AxMap1.LayerHandle(intLayCount)) & vbLf
             End If
 
         Next
@@ -711,6 +719,7 @@ Partial Public Class frmMain
             ' whole number throws into the Catch below.
             bmScreen = New Bitmap(AxMap1.ClientRectangle.Width, AxMap1.ClientRectangle.Height, gScreen)
             If chkUseScreenDims.CheckState = CheckState.Unchecked Then
+                bmScreen.Dispose()
                 bmScreen = New Bitmap(CInt(txtSeqWidth.Text.Trim()), CInt(txtSeqHeight.Text.Trim()), gScreen)
             End If
             gMem = Graphics.FromImage(bmScreen)
@@ -729,6 +738,8 @@ Partial Public Class frmMain
             gScreen.ReleaseHdc(hOld)
 
             gMem.ReleaseHdc(hdcMem)
+            gScreen.Dispose()
+            gMem.Dispose()
             ' The format is chosen from the file name's extension, not from FilterIndex, so a
             ' typed extension overrides the filter the user picked.
             saver.Filter = "Bitmap Format (*.bmp)|*.bmp|Emf Format (*.emf)|*.emf|Exif Format (*.exf)|*.exf|Gif Format (*.gif)|*.gif|Icon Format (*.Ico)|*.Ico|JPeg Format (*.jpg)|*.jpg|Png Format (*.png)|*.png|Tiff Format (*.tif)|*.tif|Wmf Format (*.wmf)|*.wmf"
@@ -754,6 +765,8 @@ Partial Public Class frmMain
 
                 bmScreen.Save(saver.FileName, iptImg)
             End If
+            bmScreen.Dispose()
+            saver.Dispose()
         Catch
             ' Bad size text, the blit and the file write all end here with the same message, and
             ' the exception detail is not shown.

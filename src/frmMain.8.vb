@@ -122,10 +122,11 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub LocationToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LocationCoordinateMenuItem.Click
-        ' The entered text is converted to Double on assignment. The empty string from a cancelled
-        ' box does not convert and throws here.
-        gEventLong = InputBox("Please enter Longitude (enter 0 to reset)", "Limit by Area", "-87.700798034")
-        gEventLat = InputBox("Please enter Latitude (enter 0 to reset)", "Limit by Area", "41.8664016723633")
+        ' Only text that reads as a number is taken. A cancelled box gives an empty string, and
+        ' that or other text leaves the value as it was.
+        Dim dblEntered As Double
+        If Double.TryParse(InputBox("Please enter Longitude (enter 0 to reset)", "Limit by Area", "-87.700798034"), dblEntered) Then gEventLong = dblEntered
+        If Double.TryParse(InputBox("Please enter Latitude (enter 0 to reset)", "Limit by Area", "41.8664016723633"), dblEntered) Then gEventLat = dblEntered
 
     End Sub
 
@@ -139,12 +140,13 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub HoodDropDown_DropDownItemClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles HoodDropDown.DropDownItemClicked
-        ' The clicked item's text must start with the area number and a space. For example, "32
-        ' Loop" sets gEventArea to 32. Text without a leading number fails the conversion.
+        ' The clicked item's text starts with the area number and a space. For example, "32
+        ' Loop" sets gEventArea to 32. "Unknown" has no number and takes its place in the list,
+        ' 78, which the query counts as an area above 77.
         Dim strHood As String = e.ClickedItem.Text
         Dim arrEventData() As String
         arrEventData = strHood.Split(" ")
-        gEventArea = arrEventData(0)
+        If Not Integer.TryParse(arrEventData(0), gEventArea) Then gEventArea = HoodDropDown.DropDownItems.IndexOf(e.ClickedItem)
 
 
     End Sub

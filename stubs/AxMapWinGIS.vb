@@ -158,6 +158,13 @@ Namespace Global.AxMapWinGIS
             Return handle
         End Function
 
+        ''' <summary>Takes the layer off the map; its handle then answers as an unknown one.</summary>
+        Public Sub RemoveLayer(ByVal handle As Integer)
+            Layers.Remove(handle)
+            Items(handle) = New MapItem
+            Invalidate()
+        End Sub
+
         Public Function NewDrawing(ByVal kind As MapWinGIS.tkDrawReferenceList) As Integer
             Return NewItem(Nothing, True)
         End Function

@@ -15,8 +15,9 @@ Namespace Global.System.Data.OleDb
             Sqlite.Open()
         End Sub
 
+        ''' <summary>Closing a connection that never opened does nothing.</summary>
         Public Sub Close()
-            Sqlite.Close()
+            If Sqlite IsNot Nothing Then Sqlite.Close()
         End Sub
     End Class
 

@@ -155,20 +155,24 @@ Public Class MapTests
                 Assert.EndsWith("il031t1990.shp", .sfCensusTracts.Filename)
                 Dim tracts As AxMapWinGIS.MapItem = .AxMap1.Items(.AxMap1.LayerHandle(.AxMap1.NumLayers - 1))
                 Assert.Same(.sfCensusTracts, tracts.Obj)
+                Assert.Single(.AxMap1.Items.Where(Function(item) item.Obj Is .sfCensusTracts))
+                Assert.Equal(0.2F, tracts.FillTransparency)
                 .ShowToolStripMenuItem13.PerformClick()
                 Assert.False(tracts.Visible)
                 .ShowToolStripMenuItem13.PerformClick()
 
                 .TabControl1.SelectedTab = .TabPage2
-                .TrackBar1.Value = 4000
+                .TrackBar1.Value = 4200
                 Ui.Raise(.TrackBar1, "OnScroll", EventArgs.Empty)
-                Assert.Equal("4000", .lblPopValue.Text)
+                Assert.Equal("4200", .lblPopValue.Text)
                 .Button1.PerformClick()
                 For tract As Integer = 0 To .sfCensusTracts.NumShapes - 1
                     Dim population As Integer = CInt(.sfCensusTracts.CellValue(2, tract))
                     Dim shade As Color = ColorTranslator.FromOle(CInt(tracts.ShapeFillColor(tract)))
-                    If population <= 4000 Then Assert.Equal(Color.FromArgb(10, 10, 10), shade)
-                    If population > 4125 Then Assert.True(shade.R > 100 AndAlso shade.R = shade.G)
+                    If population <= 4200 Then Assert.Equal(Color.FromArgb(10, 10, 10), shade)
+                    ' Less than half a step above the minimum keeps the base colour.
+                    If population > 4200 AndAlso population <= 4325 Then Assert.Equal(Color.FromArgb(100, 100, 100), shade)
+                    If population > 4325 Then Assert.True(shade.R > 100 AndAlso shade.R = shade.G)
                 Next
             End With
         End Using
@@ -186,20 +190,23 @@ Public Class MapTests
                 .Button15.PerformClick()
                 Assert.Equal({20000, 100, 500, 50}, { .trkCensusFactors2.Maximum, .trkCensusFactors2.Minimum, .trkCensusFactors2.LargeChange, .trkCensusFactors2.SmallChange})
 
-                .trkCensusFactors2.Value = 5000
+                .trkCensusFactors2.Value = 6500
                 Ui.Raise(.trkCensusFactors2, "OnScroll", EventArgs.Empty)
-                Assert.Equal("5000", .Label30.Text)
+                Assert.Equal("6500", .Label30.Text)
                 .tvwCensusFactors.SelectedNode = .tvwCensusFactors.Nodes(4)
                 .btnRetrieveFactor.PerformClick()
-                Assert.Equal("> 500000", .lblLegendMax.Text)
-                Assert.Equal("< 5000", .lblLegendBase.Text)
+                Assert.Equal("> 650000", .lblLegendMax.Text)
+                Assert.Equal("< 6500", .lblLegendBase.Text)
                 Dim tracts As AxMapWinGIS.MapItem = ui.Layer("Census Tract")
                 For tract As Integer = 0 To .sfCensusTracts.NumShapes - 1
                     Dim value As Integer = CInt(.sfCensusTracts.CellValue(5, tract))
-                    If value <= 5000 Then
+                    If value <= 6500 Then
                         Assert.Equal(CUInt(RGB(10, 10, 10)), tracts.ShapeFillColor(tract))
                         Assert.Equal(0.1F, tracts.ShapeFillTransparency(tract))
-                    ElseIf value >= 6000 Then
+                    ElseIf value < 6550 Then
+                        ' Less than half a step above the threshold takes the base colour.
+                        Assert.Equal(CUInt(RGB(100, 100, 100)), tracts.ShapeFillColor(tract))
+                    ElseIf value >= 7500 Then
                         Assert.True(tracts.ShapeFillTransparency(tract) >= 1)
                     End If
                 Next

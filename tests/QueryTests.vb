@@ -54,18 +54,20 @@ Public Class QueryTests
     End Sub
 
     <Fact>
-    Public Sub Query_WarnsOfABlankYearAndAGroupWithNothingChecked()
+    Public Sub Query_WarnsOfABlankOrNonNumericYearAndAGroupWithNothingChecked()
         Using ui As New Ui()
             With ui.Main
                 .txtStartYear.Text = ""
                 .Button16.PerformClick()
-                Assert.Equal({"Please supply both start and end year"}, ui.Messages)
+                .txtStartYear.Text = "ab"
+                .Button16.PerformClick()
+                Assert.Equal({"Please supply both start and end year", "Please supply both start and end year"}, ui.Messages)
                 Assert.Empty(ui.Events())
 
                 .txtStartYear.Text = "65"
                 .tvwFilter.Nodes(0).Checked = False
                 .Button16.PerformClick()
-                Assert.StartsWith("There was a problem running your query", ui.Messages(1))
+                Assert.StartsWith("There was a problem running your query", ui.Messages(2))
                 Assert.Empty(ui.Events())
             End With
         End Using
@@ -124,10 +126,17 @@ Public Class QueryTests
                 Assert.All(ui.Events(), Sub(node) Assert.Contains("Community:Loop", Ui.Details(node, 0)))
                 .LimitByLocationToolStripMenuItem.PerformClick()
                 Assert.Equal("Neighborhoods (Loop)", .HoodDropDown.Text)
+                .HoodDropDown.DropDownItems(78).PerformClick()
+                .Button16.PerformClick()
+                Assert.Contains("(COMAREA =99)", .strSqlLast)
 
                 .HoodDropDown.DropDownItems(0).PerformClick()
                 ui.Answers.Enqueue(Ui.Typing("-87.7"))
                 ui.Answers.Enqueue(Ui.Typing("41.87"))
+                .LocationCoordinateMenuItem.PerformClick()
+                ' Cancelled prompts keep the coordinates.
+                ui.Answers.Enqueue(Sub(dialog As Form) Ui.Press(dialog, "Cancel"))
+                ui.Answers.Enqueue(Sub(dialog As Form) Ui.Press(dialog, "Cancel"))
                 .LocationCoordinateMenuItem.PerformClick()
                 .LimitByLocationToolStripMenuItem.PerformClick()
                 Assert.Equal("Neighborhoods (All areas)", .HoodDropDown.Text)
@@ -169,6 +178,11 @@ Public Class QueryTests
                 Next
                 Assert.Equal(5, ui.Events().Count)
                 Assert.Equal(5, ui.Circles().Count)
+                ' A record with a null field is not shown, and the status names it.
+                .ds.Tables(.strTableName).Rows(5)("XCOORD") = DBNull.Value
+                Ui.Raise(.animTimer, "OnTick", EventArgs.Empty)
+                Assert.Equal("Could not show record #5. Please check the data", .lblStatus.Text)
+                Assert.Equal(5, ui.Circles().Count)
 
                 For Each cluster As ToolStripMenuItem In { .ClusterByMonthToolStripMenuItem, .ClusterByYearToolStripMenuItem}
                     cluster.PerformClick()
@@ -180,6 +194,7 @@ Public Class QueryTests
                         ' Each circle on the map belongs to one month (or year) of the listed events.
                         Dim drawn As List(Of String) = ui.Circles().Select(Function(circle) ui.Events().First(Function(node) Place(node)(0) = circle.x AndAlso Place(node)(1) = circle.y).Text).ToList()
                         If drawn.Count > 0 Then shown += 1
+                        Assert.Equal(drawn.Count, drawn.Distinct().Count())
                         If cluster Is .ClusterByMonthToolStripMenuItem Then
                             Assert.True(drawn.Select(Function(text) text.Split(":"c)(1)).Distinct().Count() <= 1)
                         Else
