@@ -121,7 +121,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub LocationToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LocationCoordinateMenuItem.Click
+    Private Sub LocationCoordinateMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LocationCoordinateMenuItem.Click
         ' Only text that reads as a number is taken. A cancelled box gives an empty string, and
         ' that or other text leaves the value as it was.
         Dim dblEntered As Double

@@ -66,19 +66,18 @@ Partial Public Class frmMain
         oHistoricalEvent.Add(oCurrentEvent)
     End Sub
     Private Sub ShowNeighborhoodNames()
-        Dim Handle As Integer
+        Dim intField As Integer
         Dim label As String
         Dim intItemNum As String
         Dim _Color As UInteger
 
         ' show communityArea Names
         _Color = RGB(255, 255, 255)
-        ' Handle is used as the attribute column for the label text, not as a layer handle.
-        Handle = 2
+        intField = 2
 
         'Show name of community area'
         For intI As Integer = 0 To sfNeighborhoods.NumShapes - 1
-            label = CheckDBNull(sfNeighborhoods.CellValue(Handle, intI), enumObjectType.StrType)
+            label = CheckDBNull(sfNeighborhoods.CellValue(intField, intI), enumObjectType.StrType)
             intItemNum = CheckDBNull(sfNeighborhoods.CellValue(1, intI), enumObjectType.StrType)
 
             Dim xPnt, yPnt As Double

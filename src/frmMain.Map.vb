@@ -20,9 +20,6 @@ Partial Public Class frmMain
 
             Dim dXOrdinate As Double = ds.Tables(strTableName).Rows(iCurrentRow).Item("XCOORD")
             Dim dYOrdinate As Double = ds.Tables(strTableName).Rows(iCurrentRow).Item("YCOORD")
-            ' DataTable column lookup falls back to a case-insensitive match, so INJDay and INJDAY
-            ' read the same column unless both spellings exist.
-            Dim dBEAT As Integer = ds.Tables(strTableName).Rows(iCurrentRow).Item("INJDay")
             Dim dINJMONTH As Double = ds.Tables(strTableName).Rows(iCurrentRow).Item("INJMONTH")
             Dim dINJYEAR As Integer = ds.Tables(strTableName).Rows(iCurrentRow).Item("INJYEAR")
             Dim dINJDAY As Integer = ds.Tables(strTableName).Rows(iCurrentRow).Item("INJDAY")
@@ -40,9 +37,8 @@ Partial Public Class frmMain
             Dim of01Sex As Int32 = ds.Tables(strTableName).Rows(iCurrentRow).Item("OFN1SEX")
             Dim of01Race As Int32 = ds.Tables(strTableName).Rows(iCurrentRow).Item("OFN1R")
             Dim pof01 As Int32 = ds.Tables(strTableName).Rows(iCurrentRow).Item("PRIOROF1")
-            Dim sexRac1 As Int32 = ds.Tables(strTableName).Rows(iCurrentRow).Item("SXRAC2")
+            Dim sexRac2 As Int32 = ds.Tables(strTableName).Rows(iCurrentRow).Item("SXRAC2")
             Dim ilocation As Int32 = ds.Tables(strTableName).Rows(iCurrentRow).Item("PLACE")
-            sexRac1 = ds.Tables(strTableName).Rows(iCurrentRow).Item("SXRAC2")
             Dim sexRac3 As Int32 = ds.Tables(strTableName).Rows(iCurrentRow).Item("SXRAC3")
             Dim sexRac4 As Int32 = ds.Tables(strTableName).Rows(iCurrentRow).Item("SXRAC4")
             Dim of02age As Int32 = ds.Tables(strTableName).Rows(iCurrentRow).Item("OFN2AGE")
@@ -65,7 +61,7 @@ Partial Public Class frmMain
                     DotColor = RaceColorMissing
                 End If
 
-            ElseIf ChkRaceVictim.Checked Then
+            ElseIf chkRaceVictim.Checked Then
                 If vicRace = 1 Then
                     DotColor = RaceColorWhite
                 ElseIf vicRace = 2 Then
@@ -114,10 +110,10 @@ Partial Public Class frmMain
                         ' x 5 = 255), the tract is flagged in arrUsedBlockR and stays a larger
                         ' pure-red dot even if its count later falls back.
                         If arrUsedblock(intZone) < 255 And Not arrUsedBlockR(intZone) Then
-                            axMap1.DrawCircleEx(MapPrefs.hndDraw, dXOrdinate, dYOrdinate, 3, Convert.ToUInt32(RGB(MapPrefs.BaseEventIntensity + arrUsedblock(intZone), 100, 100)), True)
+                            AxMap1.DrawCircleEx(MapPrefs.hndDraw, dXOrdinate, dYOrdinate, 3, Convert.ToUInt32(RGB(MapPrefs.BaseEventIntensity + arrUsedblock(intZone), 100, 100)), True)
                         Else
                             arrUsedBlockR(intZone) = True
-                            axMap1.DrawCircleEx(MapPrefs.hndDraw, dXOrdinate, dYOrdinate, 4, Convert.ToUInt32(RGB(MapPrefs.BaseEventIntensity + arrUsedblock(intZone), 0, 0)), True)
+                            AxMap1.DrawCircleEx(MapPrefs.hndDraw, dXOrdinate, dYOrdinate, 4, Convert.ToUInt32(RGB(MapPrefs.BaseEventIntensity + arrUsedblock(intZone), 0, 0)), True)
 
                         End If
                         'First One
@@ -130,10 +126,10 @@ Partial Public Class frmMain
                     If LastYear = dINJYEAR Then
                         bKeepDrawing = True
                         If arrUsedblock(intZone) < 255 And Not arrUsedBlockR(intZone) Then
-                            axMap1.DrawCircleEx(MapPrefs.hndDraw, dXOrdinate, dYOrdinate, 3, Convert.ToUInt32(RGB(MapPrefs.BaseEventIntensity + arrUsedblock(intZone), 100, 100)), True)
+                            AxMap1.DrawCircleEx(MapPrefs.hndDraw, dXOrdinate, dYOrdinate, 3, Convert.ToUInt32(RGB(MapPrefs.BaseEventIntensity + arrUsedblock(intZone), 100, 100)), True)
                         Else
                             arrUsedBlockR(intZone) = True
-                            axMap1.DrawCircleEx(MapPrefs.hndDraw, dXOrdinate, dYOrdinate, 4, Convert.ToUInt32(RGB(MapPrefs.BaseEventIntensity + arrUsedblock(intZone), 0, 0)), True)
+                            AxMap1.DrawCircleEx(MapPrefs.hndDraw, dXOrdinate, dYOrdinate, 4, Convert.ToUInt32(RGB(MapPrefs.BaseEventIntensity + arrUsedblock(intZone), 0, 0)), True)
 
                         End If
                         'First One
@@ -145,31 +141,31 @@ Partial Public Class frmMain
                 Else
                     'Add to output layer
                     If arrUsedblock(intZone) < 255 And Not arrUsedBlockR(intZone) Then
-                        axMap1.DrawCircleEx(MapPrefs.hndCity, dXOrdinate, dYOrdinate, 3, Convert.ToUInt32(RGB(MapPrefs.BaseEventIntensity + arrUsedblock(intZone), 100, 100)), True)
+                        AxMap1.DrawCircleEx(MapPrefs.hndCity, dXOrdinate, dYOrdinate, 3, Convert.ToUInt32(RGB(MapPrefs.BaseEventIntensity + arrUsedblock(intZone), 100, 100)), True)
 
                     Else
                         arrUsedBlockR(intZone) = True
-                        axMap1.DrawCircleEx(MapPrefs.hndCity, dXOrdinate, dYOrdinate, 4, Convert.ToUInt32(RGB(MapPrefs.BaseEventIntensity + arrUsedblock(intZone), 0, 0)), True)
+                        AxMap1.DrawCircleEx(MapPrefs.hndCity, dXOrdinate, dYOrdinate, 4, Convert.ToUInt32(RGB(MapPrefs.BaseEventIntensity + arrUsedblock(intZone), 0, 0)), True)
                     End If
                     bKeepDrawing = True
                 End If
             Else
                 ' A race or gender choice overrides the density colouring, and it does not set the
                 ' red flag for the tract.
-                If chkGenderOffender.Checked Or chkGenderVictim.Checked Or chkRaceOffender.Checked Or ChkRaceVictim.Checked Then
-                    axMap1.DrawCircleEx(MapPrefs.hndCity, dXOrdinate, dYOrdinate, 3, DotColor, True)
+                If chkGenderOffender.Checked Or chkGenderVictim.Checked Or chkRaceOffender.Checked Or chkRaceVictim.Checked Then
+                    AxMap1.DrawCircleEx(MapPrefs.hndCity, dXOrdinate, dYOrdinate, 3, DotColor, True)
                 ElseIf arrUsedblock(intZone) < 255 And Not arrUsedBlockR(intZone) Then
-                    axMap1.DrawCircleEx(MapPrefs.hndCity, dXOrdinate, dYOrdinate, 3, Convert.ToUInt32(RGB(MapPrefs.BaseEventIntensity + arrUsedblock(intZone), 100, 100)), True)
+                    AxMap1.DrawCircleEx(MapPrefs.hndCity, dXOrdinate, dYOrdinate, 3, Convert.ToUInt32(RGB(MapPrefs.BaseEventIntensity + arrUsedblock(intZone), 100, 100)), True)
                 Else
                     arrUsedBlockR(intZone) = True
-                    axMap1.DrawCircleEx(MapPrefs.hndCity, dXOrdinate, dYOrdinate, 4, Convert.ToUInt32(RGB(MapPrefs.BaseEventIntensity + arrUsedblock(intZone), 0, 0)), True)
+                    AxMap1.DrawCircleEx(MapPrefs.hndCity, dXOrdinate, dYOrdinate, 4, Convert.ToUInt32(RGB(MapPrefs.BaseEventIntensity + arrUsedblock(intZone), 0, 0)), True)
                 End If
-                If chkShowEventNbrs.Checked Then axMap1.AddLabelEx(MapPrefs.hndCity, dHNbr, Convert.ToUInt32(RGB(255, 255, 255)), dXOrdinate, dYOrdinate, MapWinGIS.tkHJustification.hjCenter, 0)
+                If chkShowEventNbrs.Checked Then AxMap1.AddLabelEx(MapPrefs.hndCity, dHNbr, Convert.ToUInt32(RGB(255, 255, 255)), dXOrdinate, dYOrdinate, MapWinGIS.tkHJustification.hjCenter, 0)
             End If
             txtCurrentHomicide.Text = "Record#:" & iCurrentRow & " of " & maxrows
             ' The year is prefixed with 19, so a stored 95 shows as 1995. The day code indexes
             ' arrWeekDays.
-            txtCurrentHomicide.Text = txtCurrentHomicide.Text & vbCrLf & " Case: " & vbCrLf & "ID:" & dHNbr & vbCrLf & "Date:" & dINJMONTH & "/" & Lookup.arrWeekDays(dBEAT) & "/ 19" & dINJYEAR & vbCrLf
+            txtCurrentHomicide.Text = txtCurrentHomicide.Text & vbCrLf & " Case: " & vbCrLf & "ID:" & dHNbr & vbCrLf & "Date:" & dINJMONTH & "/" & Lookup.arrWeekDays(dINJDAY) & "/ 19" & dINJYEAR & vbCrLf
             txtCurrentHomicide.Text = txtCurrentHomicide.Text & "Victim:" & vbCrLf
             txtCurrentHomicide.Text = txtCurrentHomicide.Text & "Offendor1:" & vbCrLf
 
@@ -200,7 +196,7 @@ Partial Public Class frmMain
             tvwEvents.Nodes(nClass).Nodes(2).Nodes.Add("Sex:" & Lookup.arrGender(of01Sex))
             tvwEvents.Nodes(nClass).Nodes(2).Nodes.Add("Race:" & Lookup.arrRace(of01Race))
             tvwEvents.Nodes(nClass).Nodes(2).Nodes.Add("Prior Offenses:" & Lookup.arrORecord(pof01))
-            tvwEvents.Nodes(nClass).Nodes(2).Nodes.Add("Sex-Race offendor 2:" & Lookup.arrSexRace(sexRac1))
+            tvwEvents.Nodes(nClass).Nodes(2).Nodes.Add("Sex-Race offendor 2:" & Lookup.arrSexRace(sexRac2))
             tvwEvents.Nodes(nClass).Nodes(2).Nodes.Add("Prior Offenses (offendero 2):" & Lookup.arrORecord(pof02))
             tvwEvents.Nodes(nClass).Nodes(2).Nodes.Add("Sex-Race offendor 3:" & Lookup.arrSexRace(sexRac3))
 
@@ -213,23 +209,23 @@ Partial Public Class frmMain
 
     Private Sub btnZoomIn_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
     btnZoomIn.Click
-        axMap1.CursorMode = MapWinGIS.tkCursorMode.cmZoomIn
-        axMap1.Update()
+        AxMap1.CursorMode = MapWinGIS.tkCursorMode.cmZoomIn
+        AxMap1.Update()
     End Sub
 
     Private Sub btnZoomOut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
     btnZoomOut.Click
-        axMap1.CursorMode = MapWinGIS.tkCursorMode.cmZoomOut
+        AxMap1.CursorMode = MapWinGIS.tkCursorMode.cmZoomOut
     End Sub
 
     Private Sub btnPan_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
     btnPan.Click
-        axMap1.CursorMode = MapWinGIS.tkCursorMode.cmPan
+        AxMap1.CursorMode = MapWinGIS.tkCursorMode.cmPan
     End Sub
 
     Private Sub btnFullExtents_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
     btnFullExtents.Click
-        axMap1.ZoomToMaxExtents()
+        AxMap1.ZoomToMaxExtents()
     End Sub
 
     Private Sub ToolStripButton1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
@@ -237,16 +233,16 @@ Partial Public Class frmMain
         ' Toggles mouse-event forwarding. The mode ends in cmNone, so the map itself does not zoom
         ' or pan on clicks, and the hand cursor marks the mode. Turning it off leaves the cursor
         ' mode at cmNone.
-        If axMap1.SendMouseDown = False Then
-            axMap1.SendMouseDown = True
-            axMap1.SendMouseUp = True
-            axMap1.CursorMode = MapWinGIS.tkCursorMode.cmSelection
-            axMap1.SendSelectBoxFinal = True
-            axMap1.CursorMode = MapWinGIS.tkCursorMode.cmNone
-            axMap1.Cursor = Windows.Forms.Cursors.Hand
+        If AxMap1.SendMouseDown = False Then
+            AxMap1.SendMouseDown = True
+            AxMap1.SendMouseUp = True
+            AxMap1.CursorMode = MapWinGIS.tkCursorMode.cmSelection
+            AxMap1.SendSelectBoxFinal = True
+            AxMap1.CursorMode = MapWinGIS.tkCursorMode.cmNone
+            AxMap1.Cursor = Windows.Forms.Cursors.Hand
         Else
-            axMap1.SendMouseDown = False
-            axMap1.SendMouseUp = False
+            AxMap1.SendMouseDown = False
+            AxMap1.SendMouseUp = False
         End If
     End Sub
 
@@ -339,65 +335,65 @@ Partial Public Class frmMain
     Private Sub EnableToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles EnableToolStripMenuItem.Click
         ' The layer follows the item's check state as it stands when Click is raised. Unchecked
         ' converts to False and any other state to True.
-        axMap1.LayerVisible(MapPrefs.hndCity) = EnableToolStripMenuItem.CheckState
+        AxMap1.LayerVisible(MapPrefs.hndCity) = EnableToolStripMenuItem.CheckState
     End Sub
 
     Private Sub ShowToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ShowToolStripMenuItem.Click
-        axMap1.LayerVisible(MapPrefs.hndPrecincts) = ShowToolStripMenuItem.CheckState
+        AxMap1.LayerVisible(MapPrefs.hndPrecincts) = ShowToolStripMenuItem.CheckState
     End Sub
 
     Private Sub ShowToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ShowToolStripMenuItem1.Click
-        axMap1.LayerVisible(MapPrefs.hndWards) = ShowToolStripMenuItem1.CheckState
+        AxMap1.LayerVisible(MapPrefs.hndWards) = ShowToolStripMenuItem1.CheckState
     End Sub
 
     Private Sub ShowToolStripMenuItem2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ShowToolStripMenuItem2.Click
-        axMap1.LayerVisible(MapPrefs.hndBusinessDistrict) = ShowToolStripMenuItem2.CheckState
+        AxMap1.LayerVisible(MapPrefs.hndBusinessDistrict) = ShowToolStripMenuItem2.CheckState
     End Sub
 
     Private Sub ShowToolStripMenuItem3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ShowToolStripMenuItem3.Click
-        axMap1.LayerVisible(MapPrefs.hndParks) = ShowToolStripMenuItem3.CheckState
+        AxMap1.LayerVisible(MapPrefs.hndParks) = ShowToolStripMenuItem3.CheckState
     End Sub
 
     Private Sub ShowToolStripMenuItem4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ShowToolStripMenuItem4.Click
-        axMap1.LayerVisible(MapPrefs.hndForests) = ShowToolStripMenuItem4.CheckState
+        AxMap1.LayerVisible(MapPrefs.hndForests) = ShowToolStripMenuItem4.CheckState
     End Sub
 
     Private Sub ShowToolStripMenuItem5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ShowToolStripMenuItem5.Click
-        axMap1.LayerVisible(MapPrefs.hndWater) = ShowToolStripMenuItem5.CheckState
+        AxMap1.LayerVisible(MapPrefs.hndWater) = ShowToolStripMenuItem5.CheckState
     End Sub
 
     Private Sub ShowToolStripMenuItem6_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ShowToolStripMenuItem6.Click
-        axMap1.LayerVisible(MapPrefs.hndLibraries) = ShowToolStripMenuItem6.CheckState
+        AxMap1.LayerVisible(MapPrefs.hndLibraries) = ShowToolStripMenuItem6.CheckState
     End Sub
 
     Private Sub ShowToolStripMenuItem7_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ShowToolStripMenuItem7.Click
-        axMap1.LayerVisible(MapPrefs.hndSchoolDistricts) = ShowToolStripMenuItem7.CheckState
+        AxMap1.LayerVisible(MapPrefs.hndSchoolDistricts) = ShowToolStripMenuItem7.CheckState
     End Sub
 
     Private Sub ShowToolStripMenuItem8_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ShowToolStripMenuItem8.Click
-        axMap1.LayerVisible(MapPrefs.hndCTALines) = ShowToolStripMenuItem8.CheckState
+        AxMap1.LayerVisible(MapPrefs.hndCTALines) = ShowToolStripMenuItem8.CheckState
     End Sub
 
     Private Sub ShowToolStripMenuItem9_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ShowToolStripMenuItem9.Click
-        axMap1.LayerVisible(MapPrefs.hndCTAStations) = ShowToolStripMenuItem9.CheckState
+        AxMap1.LayerVisible(MapPrefs.hndCTAStations) = ShowToolStripMenuItem9.CheckState
     End Sub
 
     Private Sub ShowToolStripMenuItem10_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ShowToolStripMenuItem10.Click
         ' Neighbourhood names are labels, not layer visibility, so unchecking clears them and
         ' checking rebuilds them.
-        If ShowToolStripMenuItem10.CheckState = Windows.Forms.CheckState.Checked Then ShowNeighborhoodNames() Else axMap1.ClearLabels(MapPrefs.hndNeighborhoods)
+        If ShowToolStripMenuItem10.CheckState = Windows.Forms.CheckState.Checked Then ShowNeighborhoodNames() Else AxMap1.ClearLabels(MapPrefs.hndNeighborhoods)
     End Sub
 
     Private Sub ShowToolStripMenuItem11_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ShowToolStripMenuItem11.Click
-        axMap1.LayerVisible(MapPrefs.hndStreets) = ShowToolStripMenuItem11.CheckState
+        AxMap1.LayerVisible(MapPrefs.hndStreets) = ShowToolStripMenuItem11.CheckState
     End Sub
 
     Private Sub ShowToolStripMenuItem14_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ShowToolStripMenuItem14.Click
-        axMap1.LayerVisible(MapPrefs.hndLandmarks) = ShowToolStripMenuItem14.CheckState
+        AxMap1.LayerVisible(MapPrefs.hndLandmarks) = ShowToolStripMenuItem14.CheckState
     End Sub
 
     Private Sub ToolStripMenuItem4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem4.Click
-        axMap1.LayerVisible(MapPrefs.hndCensusAggregate) = ToolStripMenuItem4.CheckState
+        AxMap1.LayerVisible(MapPrefs.hndCensusAggregate) = ToolStripMenuItem4.CheckState
     End Sub
 
     Private Sub ShowToolStripMenuItem12_Click(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -451,19 +447,19 @@ Partial Public Class frmMain
             destGraphics.Dispose()
             dialog.Dispose()
 
-            Dim strImageFormat As ImageFormat
+            Dim imgFormat As ImageFormat
             ' JPEG is the fallback when no format box is checked.
             If chkJPG.Checked Then
-                strImageFormat = ImageFormat.Jpeg
+                imgFormat = ImageFormat.Jpeg
             ElseIf chkBMP.Checked Then
-                strImageFormat = ImageFormat.Bmp
+                imgFormat = ImageFormat.Bmp
             ElseIf chkGIF.Checked Then
-                strImageFormat = ImageFormat.Gif
+                imgFormat = ImageFormat.Gif
             Else
-                strImageFormat = ImageFormat.Jpeg
+                imgFormat = ImageFormat.Jpeg
             End If
 
-            mapImage.Save(strFileName, strImageFormat)
+            mapImage.Save(strFileName, imgFormat)
             mapImage.Dispose()
             lblStatus.Text = ""
 

@@ -307,7 +307,7 @@ Partial Public Class frmMain
                 SetVisSettings()
                 Me.CleanMap()
                 Me.GetUserValues()
-                Me.pullData(getSelectedSQL)
+                Me.Pulldata(getSelectedSQL)
                 Dim dblInterval As Double
                 ' CDbl on text that is not a number throws, and the Catch reports it as a settings
                 ' problem.

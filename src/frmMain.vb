@@ -96,7 +96,7 @@ Partial Public Class frmMain
     ''' the whole call and be released by whatever code obtained them.
     ''' </summary>
     Private Declare Function BitBlt Lib "gdi32.dll" (hdcDest As IntPtr,
-        nXDest As Integer, _nYDest As Integer, nWidth As Integer,
+        nXDest As Integer, nYDest As Integer, nWidth As Integer,
         nHeight As Integer, hdcSrc As IntPtr, nXSrc As Integer,
         nYSrc As Integer, dwRop As Integer) As Boolean
 
