@@ -116,12 +116,12 @@ Module Lookup
     ''' Leaving out ObjectType means StrType (0), so DBNull becomes "". For example,
     ''' CheckDBNull(DBNull.Value, enumObjectType.IntType) returns 0.
     ''' </summary>
-    Public Function CheckDBNull(ByVal obj As Object, Optional ByVal ObjectType As enumObjectType = 0)
+    Public Function CheckDBNull(ByVal obj As Object, Optional ByVal ObjectType As enumObjectType = enumObjectType.StrType)
         Dim ReturnObj As Object
         ReturnObj = obj
-        If ObjectType = enumObjectType.StrType And IsDBNull((obj)) = True Then
+        If ObjectType = enumObjectType.StrType And IsDBNull(obj) = True Then
             ReturnObj = ""
-        ElseIf ObjectType = enumObjectType.IntType And IsDBNull((obj)) = True Then
+        ElseIf ObjectType = enumObjectType.IntType And IsDBNull(obj) = True Then
             ReturnObj = 0
         ElseIf ObjectType = enumObjectType.DblType And IsDBNull(obj) = True Then
             ReturnObj = 0.0

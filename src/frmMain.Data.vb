@@ -140,7 +140,6 @@ Partial Public Class frmMain
         Dim MyConnection As System.Data.OleDb.OleDbConnection
         MyConnection = New System.Data.OleDb.OleDbConnection 'connection to data        
         Try
-            Dim ImportsCls As Boolean = False
             Call GetHistoricalEvents()
 
             ' The Jet 4.0 OLE DB provider is available only to 32-bit processes, so the program
@@ -174,18 +173,8 @@ Partial Public Class frmMain
     ''' </summary>
     Private Function getSelectedSQL() As String
         Dim SearchString As String = ""
-        Dim strBuilder As String = ""
-        Dim iArray(5) As Int32        'Array that will hold values for each field
-        iArray(0) = -1
-        iArray(1) = -1
-        iArray(2) = -1
-        iArray(3) = -1
-        iArray(4) = -1
-        iArray(5) = -1                'A value of -1 indicates no preference on the field value
-        Dim SELVAL As String = ""
         Dim SELFIEL As Int16 = 0
         Dim flgStart As Boolean = False
-        Dim flgEmpty As Boolean = False
         Dim ELIM As Integer = 0
         Dim intMonthStart As Integer
         Dim intMonthEnd As Integer
@@ -223,10 +212,10 @@ Partial Public Class frmMain
                     ' "abcd3" adds 3. Names in these groups need more than four characters, or
                     ' Substring throws. The value is appended unquoted, so whatever follows those
                     ' four characters must be a literal Jet SQL can compare directly.
-                    SearchString = SearchString & " and (SYNDROME= " & tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Name.ToString.Substring(4)
+                    SearchString = SearchString & " and (SYNDROME= " & tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Name.Substring(4)
                     flgStart = True
                 Else
-                    SearchString = SearchString & " or SYNDROME = " & tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Name.ToString.Substring(4)
+                    SearchString = SearchString & " or SYNDROME = " & tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Name.Substring(4)
                 End If
             End If
         Next
@@ -242,10 +231,10 @@ skip0:
         For SELFIEL = 0 To tvwFilter.Nodes.Item(ELIM).Nodes.Count - 1
             If tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Checked = True Then
                 If flgStart = False Then
-                    SearchString = SearchString & " and (DOMESTIC = " & tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Name.ToString.Substring(4)
+                    SearchString = SearchString & " and (DOMESTIC = " & tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Name.Substring(4)
                     flgStart = True
                 Else
-                    SearchString = SearchString & " or DOMESTIC = " & tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Name.ToString.Substring(4)
+                    SearchString = SearchString & " or DOMESTIC = " & tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Name.Substring(4)
                 End If
             End If
         Next
@@ -284,10 +273,10 @@ skip_vicage:
         For SELFIEL = 0 To tvwFilter.Nodes.Item(ELIM).Nodes.Count - 1
             If tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Checked = True Then
                 If flgStart = False Then
-                    SearchString = SearchString & " and (VICSEX = " & tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Name.ToString.Substring(4)
+                    SearchString = SearchString & " and (VICSEX = " & tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Name.Substring(4)
                     flgStart = True
                 Else
-                    SearchString = SearchString & " or VICSEX = " & tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Name.ToString.Substring(4)
+                    SearchString = SearchString & " or VICSEX = " & tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Name.Substring(4)
                 End If
             End If
         Next
@@ -304,10 +293,10 @@ skip_vicsex:
         For SELFIEL = 0 To tvwFilter.Nodes.Item(ELIM).Nodes.Count - 1
             If tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Checked = True Then
                 If flgStart = False Then
-                    SearchString = SearchString & " and (VICRACE = " & tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Name.ToString.Substring(4)
+                    SearchString = SearchString & " and (VICRACE = " & tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Name.Substring(4)
                     flgStart = True
                 Else
-                    SearchString = SearchString & " or VICRACE = " & tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Name.ToString.Substring(4)
+                    SearchString = SearchString & " or VICRACE = " & tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Name.Substring(4)
                 End If
             End If
         Next
@@ -323,10 +312,10 @@ skip_vicrace:
         For SELFIEL = 0 To tvwFilter.Nodes.Item(ELIM).Nodes.Count - 1
             If tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Checked = True Then
                 If flgStart = False Then
-                    SearchString = SearchString & " and (PRIORVIC = " & tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Name.ToString.Substring(4)
+                    SearchString = SearchString & " and (PRIORVIC = " & tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Name.Substring(4)
                     flgStart = True
                 Else
-                    SearchString = SearchString & " or PRIORVIC = " & tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Name.ToString.Substring(4)
+                    SearchString = SearchString & " or PRIORVIC = " & tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Name.Substring(4)
                 End If
             End If
         Next
@@ -361,10 +350,10 @@ skip_ofn1age:
         For SELFIEL = 0 To tvwFilter.Nodes.Item(ELIM).Nodes.Count - 1
             If tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Checked = True Then
                 If flgStart = False Then
-                    SearchString = SearchString & " and (OFN1SEX = " & tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Name.ToString.Substring(4)
+                    SearchString = SearchString & " and (OFN1SEX = " & tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Name.Substring(4)
                     flgStart = True
                 Else
-                    SearchString = SearchString & " or OFN1SEX = " & tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Name.ToString.Substring(4)
+                    SearchString = SearchString & " or OFN1SEX = " & tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Name.Substring(4)
                 End If
             End If
         Next
@@ -380,10 +369,10 @@ skip_ofn1sex:
         For SELFIEL = 0 To tvwFilter.Nodes.Item(ELIM).Nodes.Count - 1
             If tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Checked = True Then
                 If flgStart = False Then
-                    SearchString = SearchString & " and (OFN1R = " & tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Name.ToString.Substring(4)
+                    SearchString = SearchString & " and (OFN1R = " & tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Name.Substring(4)
                     flgStart = True
                 Else
-                    SearchString = SearchString & " or OFN1R = " & tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Name.ToString.Substring(4)
+                    SearchString = SearchString & " or OFN1R = " & tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Name.Substring(4)
                 End If
             End If
         Next
@@ -399,10 +388,10 @@ skip_ofn1race:
         For SELFIEL = 0 To tvwFilter.Nodes.Item(ELIM).Nodes.Count - 1
             If tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Checked = True Then
                 If flgStart = False Then
-                    SearchString = SearchString & " and (PRIOROF1 = " & tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Name.ToString.Substring(4)
+                    SearchString = SearchString & " and (PRIOROF1 = " & tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Name.Substring(4)
                     flgStart = True
                 Else
-                    SearchString = SearchString & " or PRIOROF1 = " & tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Name.ToString.Substring(4)
+                    SearchString = SearchString & " or PRIOROF1 = " & tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Name.Substring(4)
                 End If
             End If
         Next
@@ -439,10 +428,10 @@ skip_sxrac2:
         For SELFIEL = 0 To tvwFilter.Nodes.Item(ELIM).Nodes.Count - 1
             If tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Checked = True Then
                 If flgStart = False Then
-                    SearchString = SearchString & " and (PLACE = " & tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Name.ToString.Substring(4)
+                    SearchString = SearchString & " and (PLACE = " & tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Name.Substring(4)
                     flgStart = True
                 Else
-                    SearchString = SearchString & " or PLACE= " & tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Name.ToString.Substring(4)
+                    SearchString = SearchString & " or PLACE= " & tvwFilter.Nodes.Item(ELIM).Nodes.Item(SELFIEL).Name.Substring(4)
                 End If
             End If
         Next
@@ -478,7 +467,7 @@ skip_WEAPON:
             ' This overwrites the field itself, so later queries also see 99 until gEventArea is
             ' set again. For example, 80 becomes COMAREA = 99.
             If gEventArea > 77 Then gEventArea = 99 ' if an over area was clicked, set to the general area
-            SearchString = SearchString & " and (COMAREA =" & CStr(gEventArea) & ") "
+            SearchString = SearchString & " and (COMAREA =" & gEventArea & ") "
         End If
 
         ' Rows come back in year-then-month order, and that is the order showSelected draws them
@@ -503,7 +492,6 @@ skip_WEAPON:
         Dim i As Integer
         Dim sCoord As System.String
         Dim ptX, ptY As Double
-        Dim p As New MapWinGIS.Point
         ' FileMode.Create truncates an existing file, so the seek to the end below lands at
         ' position 0 and the file always starts empty.
         fs = New FileStream(strFilePath & "\coords3.txt", FileMode.Create, FileAccess.Write)

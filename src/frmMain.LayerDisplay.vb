@@ -13,7 +13,7 @@ Partial Public Class frmMain
         For intI As Integer = 1 To 77
             ' Entry 0 is "All Areas" and areas 1 to 77 follow in order, so a dropdown index equals
             ' its area number. "Unknown" lands at index 78.
-            HoodDropDown.DropDownItems.Add(intI & " " & arrCommunityArea(intI).ToString)
+            HoodDropDown.DropDownItems.Add(intI & " " & arrCommunityArea(intI))
         Next
         HoodDropDown.DropDownItems.Add("Unknown")
 
@@ -68,7 +68,6 @@ Partial Public Class frmMain
     Private Sub ShowNeighborhoodNames()
         Dim intField As Integer
         Dim label As String
-        Dim intItemNum As String
         Dim _Color As UInteger
 
         ' show communityArea Names
@@ -78,7 +77,6 @@ Partial Public Class frmMain
         'Show name of community area'
         For intI As Integer = 0 To sfNeighborhoods.NumShapes - 1
             label = CheckDBNull(sfNeighborhoods.CellValue(intField, intI), enumObjectType.StrType)
-            intItemNum = CheckDBNull(sfNeighborhoods.CellValue(1, intI), enumObjectType.StrType)
 
             Dim xPnt, yPnt As Double
             ' Labels anchor at the shape's first vertex, so they sit on the outline rather than at
@@ -108,7 +106,6 @@ Partial Public Class frmMain
     End Sub
     Private Sub ShowLayerInfo(ByVal shp As MapWinGIS.Shapefile, ByVal fieldnum As Short, ByVal intHandle As Integer, Optional ByVal strType As String = "none")
         Dim label As String
-        Dim intItemNum As String
         Dim _Color As UInteger
         ' show labels
         _Color = RGB(255, 255, 255)
@@ -119,7 +116,6 @@ Partial Public Class frmMain
         'for street names only, filter to show only longer streets without all the tiny ones'
         If (strType = "street names") Then
             For intI As Integer = 0 To shp.NumShapes - 1
-                intItemNum = shp.CellValue(fieldnum, intI)
                 ' Only shapes whose column 6 value exceeds 500 get a street label.
                 If (shp.CellValue(6, intI) > 500) Then
                     label = shp.CellValue(fieldnum, intI)
@@ -136,8 +132,6 @@ Partial Public Class frmMain
             Next intI
         Else
             For intI As Integer = 0 To shp.NumShapes - 1
-                intItemNum = shp.CellValue(fieldnum, intI)
-
                 label = shp.CellValue(fieldnum, intI)
 
                 Dim xPnt, yPnt As Double
@@ -151,13 +145,8 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub ShowCensusPop()
-        Dim label As String
-        Dim _Color As UInteger
         Dim Population As Integer
         Dim decPercent As Short
-
-        ' show labels
-        _Color = RGB(255, 255, 255)
 
         'color code population'
         Dim NewColor(2) As UInteger
@@ -165,7 +154,6 @@ Partial Public Class frmMain
         NewColor(1) = 0
         NewColor(2) = 0
         For intI As Integer = 0 To sfCensusTracts.NumShapes - 1
-            label = sfCensusTracts.CellValue(0, intI)
             Population = sfCensusTracts.CellValue(9, intI)
 
             If Population > MapPrefs.CensusTractPopMin Then
@@ -198,15 +186,11 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub ShowCensusFactor(ByVal intField As Integer, ByVal intThreashold As Integer, Optional ByVal intDivisor As Integer = 250)
-        Dim _Color As UInteger
         Dim Value As Integer
         Dim decPercent As Short
         Dim NewColor() As UInteger
         Dim decFillTransparancy As Single
         Try
-
-            ' show labels
-            _Color = RGB(255, 255, 255)
 
             'color code population'
             ReDim NewColor(2)
@@ -270,14 +254,9 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub ShowCensusPop2()
-        Dim label As String
-        Dim _Color As UInteger
         Dim Population As Integer
         Dim decPercent As Short
         Dim NewColor() As UInteger
-
-        ' show labels
-        _Color = RGB(255, 255, 255)
 
         'color code population'
         ReDim NewColor(2)
@@ -285,7 +264,6 @@ Partial Public Class frmMain
         NewColor(1) = 0
         NewColor(2) = 0
         For intI As Integer = 0 To sfCensusTracts.NumShapes - 1
-            label = sfCensusTracts.CellValue(0, intI)
             Population = sfCensusTracts.CellValue(2, intI)
 
             If Population > MapPrefs.CensusTractPopMin Then

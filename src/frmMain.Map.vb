@@ -169,7 +169,7 @@ Partial Public Class frmMain
             txtCurrentHomicide.Text = txtCurrentHomicide.Text & "Victim:" & vbCrLf
             txtCurrentHomicide.Text = txtCurrentHomicide.Text & "Offendor1:" & vbCrLf
 
-            Dim nClass As Integer = tvwEvents.Nodes.Add("Event#" & dHNbr & ":" & Lookup.arrMonths(dINJMONTH - 1).ToString).Index
+            Dim nClass As Integer = tvwEvents.Nodes.Add("Event#" & dHNbr & ":" & Lookup.arrMonths(dINJMONTH - 1)).Index
             tvwEvents.Nodes(nClass).Nodes.Add("Event")
             tvwEvents.Nodes(nClass).Nodes.Add("Victim")
             tvwEvents.Nodes(nClass).Nodes.Add("Offendor")
@@ -179,7 +179,7 @@ Partial Public Class frmMain
             tvwEvents.Nodes(nClass).Nodes(2).Nodes.Add("Lat:" & dYOrdinate)
 
 
-            tvwEvents.Nodes(nClass).Nodes(0).Nodes.Add("Type:" & Lookup.arrSyndrome(dInjuryType).ToString)
+            tvwEvents.Nodes(nClass).Nodes(0).Nodes.Add("Type:" & Lookup.arrSyndrome(dInjuryType))
             tvwEvents.Nodes(nClass).Nodes(0).Nodes.Add("Location:" & Lookup.arrPlace(ilocation))
             tvwEvents.Nodes(nClass).Nodes(0).Nodes.Add("Relationship:" & Lookup.arrRelation(iRelationship))
             tvwEvents.Nodes(nClass).Nodes(0).Nodes.Add("Weapon:" & Lookup.arrWeapons(dWeapon))
@@ -433,7 +433,6 @@ Partial Public Class frmMain
             hDC = pic.GetHdc
             Dim DestDeviceContext As IntPtr
             DestDeviceContext = destGraphics.GetHdc
-            Dim dialog As New SaveFileDialog
 
             ' Blt the bits to the same dc
             ' (you could BLT it elsewhere here or copy the bitmap to the clipboard)
@@ -445,7 +444,6 @@ Partial Public Class frmMain
             destGraphics.ReleaseHdc(DestDeviceContext)
             pic.Dispose()
             destGraphics.Dispose()
-            dialog.Dispose()
 
             Dim imgFormat As ImageFormat
             ' JPEG is the fallback when no format box is checked.

@@ -733,7 +733,7 @@ Partial Public Class frmMain
             hdcMem = gMem.GetHdc()
             Dim saver As New SaveFileDialog
             ' perform the BitBlt() of the current screen image 
-            BitBlt(hdcMem, 0, 0, AxMap1.ClientRectangle.Width, AxMap1.ClientRectangle.Height, hOld, 0, 0, &HCC0020)
+            BitBlt(hdcMem, 0, 0, AxMap1.ClientRectangle.Width, AxMap1.ClientRectangle.Height, hOld, 0, 0, CInt(CopyPixelOperation.SourceCopy))
             ' release our screen image device context 
             gScreen.ReleaseHdc(hOld)
 
