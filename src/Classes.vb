@@ -1,13 +1,5 @@
-''' <summary>
-''' Types nested in a module are promoted to the enclosing namespace. They can be referenced as
-''' Chicago.UserQuery as well as Chicago.Classes.UserQuery.
-''' </summary>
 Module Classes
 
-    ''' <summary>
-    ''' Short fields cap each value at 32767. This is enough for the year, month, day and
-    ''' weekday numbers these fields hold.
-    ''' </summary>
     Public Class HistoricalEvent
         Public month As Short
         Public year As Short
@@ -19,9 +11,6 @@ Module Classes
 
     Public Class UserQuery
         Public SYNDROME As Short = 100
-        ''' <summary>
-        ''' The default window spans the two years 1965 and 1966.
-        ''' </summary>
         Public YearStart As Integer = 1965
         Public YearEnd As Integer = 1966
 
@@ -29,56 +18,29 @@ Module Classes
         Public MonthEnd As Integer = 12
         Public DayStart As Integer = 1
         Public DayEnd As Integer = 31
-        ''' <summary>
-        ''' Under implicit conversion, False is stored as 0 here. True would be stored as -1.
-        ''' </summary>
         Public EventDay As Integer = False
         Public TimeStart As Integer = 0
 
         Public showNeighborhoodNames As Boolean = False
-        ''' <summary>
-        ''' The integer 0 is converted when assigned, so State starts as the one-character
-        ''' string "0", not as an empty string.
-        ''' </summary>
         Public State As String = 0
         Public MinFatals As Integer = 0
         Public MaxFatals As Integer = 1000
         Public MinDamage As Integer = 0
         Public MaxDamage As Integer = 1000
 
-        ''' <summary>
-        ''' These defaults match MonthStart, MonthEnd, DayStart and DayEnd above, but they are
-        ''' separate fields. Changing one pair does not change the other.
-        ''' </summary>
         Public StartMonth As Integer = 1
         Public StartDay As Integer = 1
         Public StartTime As Integer = 0
         Public EndMonth As Integer = 12
         Public EndDay As Integer = 31
-        ''' <summary>
-        ''' The defaults StartTime 0 and EndTime 24 cover the whole day, so 24 is an accepted
-        ''' upper value.
-        ''' </summary>
         Public EndTime As Integer = 24
         Public ShowCountyNames As Boolean = False
         Public ShowCountyPop As Boolean = True
-        ''' <summary>
-        ''' Twelve flags at indices 0 to 11. Each UserQuery instance gets its own array, so
-        ''' changing one query's flags leaves the other queries unchanged.
-        ''' </summary>
         Public MonthsToShow() As Boolean = {True, True, True, True, True, True, True, True, True, True, True, True}
 
 
-        ''' <summary>
-        ''' With no initializers, these sums start at 0 for every new query. Accumulating across
-        ''' queries requires reusing the same instance.
-        ''' </summary>
         Public SumInjuries As Integer
         Public SumDeaths As Integer
-        ''' <summary>
-        ''' The running totals start at 0. A total above 2,147,483,647 overflows Integer and
-        ''' throws.
-        ''' </summary>
         Public SumDamage As Integer
         Public SumTornados As Integer
         Public WidthFactor As Integer = 250
@@ -87,10 +49,6 @@ Module Classes
         Public ShowDateVis As Boolean = False
 
 
-        ''' <summary>
-        ''' Sort fields in precedence order: year first, then month, then day. OrderByDesc holds
-        ''' the direction separately.
-        ''' </summary>
         Public OrderBy As String = "Year, Month, Day"
         Public OrderByDesc As String = "Desc"
 
@@ -107,10 +65,6 @@ Module Classes
     Public Class FilterSettings
     End Class
     Public Class FactorList
-        ''' <summary>
-        ''' VB declares the upper bound, so each of these three arrays holds 501 elements,
-        ''' indexed 0 to 500. Code that fills them must stay within 500.
-        ''' </summary>
         Public FactorA1(500) As Double
         Public FactorA2(500) As String
         Public FactorA3(500) As Double
@@ -134,9 +88,6 @@ Module Classes
         Public StLon As Double
         Public SpLat As Double
         Public SpLon As Double
-        ''' <summary>
-        ''' Length and Width are whole numbers, so any fractional part is dropped on assignment.
-        ''' </summary>
         Public Length As Integer
         Public Ongd As Integer
         Public PathArea As Double
@@ -170,10 +121,6 @@ Module Classes
         Public hndCounties As Integer
         Public hndRoads As Integer
         Public hndWater As Integer
-        ''' <summary>
-        ''' Short holds at most 32767. Assigning a larger handle value here throws
-        ''' OverflowException, while the Integer handle fields accept up to 2,147,483,647.
-        ''' </summary>
         Public hndSchoolDistricts As Short
         Public hndCTAStations As Short
         Public hndCTALines As Short
@@ -206,10 +153,6 @@ Module Classes
         Public ShowDeath As Boolean = False
 
 
-        ''' <summary>
-        ''' Each colour has three components, read as red, green and blue. The defaults for
-        ''' water {0, 0, 200} and forest {0, 120, 0} follow this order.
-        ''' </summary>
         Public MapColor() As Integer = {50, 50, 50}
         Public MapPopColor() As Integer = {100, 100, 100}
         Public MapColorWhite() As Integer = {0, 100, 0}
@@ -260,10 +203,6 @@ Module Classes
         Public MapFAreaColor() As Integer = {255, 0, 0}
         Public BaseEventIntensity As Short = 100
 
-        ''' <summary>
-        ''' There are thirteen slots, Month0Color through Month12Color. That is one more than
-        ''' the number of entries in UserQuery.MonthsToShow.
-        ''' </summary>
         Public Month0Color() As Integer = {255, 250, 205}
         Public Month1Color() As Integer = {238, 233, 191}
         Public Month2Color() As Integer = {139, 137, 112}
@@ -278,9 +217,6 @@ Module Classes
         Public Month11Color() As Integer = {0, 0, 139}
         Public Month12Color() As Integer = {112, 147, 219}
 
-        ''' <summary>
-        ''' Six flags at indices 0 to 5.
-        ''' </summary>
         Public ShowForces() As Boolean = {True, True, True, True, True, True}
         Public ShowFArea As Boolean = False
 

@@ -1,52 +1,19 @@
 Module Lookup
-    ''' <summary>
-    ''' Thirty-one slots, indexed by MapColors values. SetupDomaincolors fills 0 to 26, and slots 27
-    ''' to 30 stay 0. Each entry is a VB RGB value with red in the low byte, so RGB(192, 51, 51) is
-    ''' &amp;H3333C0.
-    ''' </summary>
     Public intColors(30) As UInteger
-    ''' <summary>
-    ''' Indices 10 to 15 all read Landmarks, so those six codes share one name.
-    ''' </summary>
     Public ArrShapefiles() As String = {"State", "City Boundary", "Precincts", "Wards", "Hydro", "Streets", "Libraries", "Parks", "Forests", "School Grounds", "Landmarks", "Landmarks", "Landmarks", "Landmarks", "Landmarks", "Landmarks"}
-    ''' <summary>
-    ''' Indices 0 to 6 line up with DayOfWeek, where Sunday is 0. Index 7 is Unknown and index 8 is
-    ''' Missing.
-    ''' </summary>
     Public arrWeekDays() As String = {"Sunday", "Monday", "Tuesday", "Wednesday", "Thursday", "Friday", "Saturday", "Unknown", "Missing"}
     'use DayOfWeek.Sunday,Monday, etc.
     Public arrMonths() As String = {"Janaury", "February", "March", "April", "May", "June", "July", "August", "September", "October", "November", "December"}
-    ''' <summary>
-    ''' Zero-based: code 0 is Mystery and code 10 is Hand,fist,feet. Codes above 10 are out of
-    ''' range.
-    ''' </summary>
     Public arrWeapons() As String = {"Mystery", "Automatic", "Handgun (non-auto)", "Rifle(non-auto)", "Shotgun", "Firearm(type unknown", "Knife(sharp instrument)", "Club(blunt instrument)", "Arson", "Other Weapon", "Hand,fist,feet"}
-    ''' <summary>
-    ''' Sized for codes 0 to 400, while SetCommunityAreas fills only 0 to 77 and 99. All other slots
-    ''' hold Nothing.
-    ''' </summary>
     Public arrCommunityArea(400) As String
-    ''' <summary>
-    ''' Padded with Missing up to index 15, so any code from 0 to 15 resolves to text.
-    ''' </summary>
     Public arrRace() As String = {"Error", "White Non-Latino", "Black Non-Latino", "Latino", "Asian,Other", "Missing", "Missing", "Missing", "Missing", "Missing", "Missing", "Missing", "Missing", "Missing", "Missing", "Missing"}
-    ''' <summary>
-    ''' Padded the same way, up to index 14.
-    ''' </summary>
     Public arrGender() As String = {"Unknonw", "Male", "Female", "Missing", "Missing", "Missing", "Missing", "Missing", "Missing", "Missing", "Missing", "Missing", "Missing", "Missing", "Missing"}
     Public arrSyndrome() As String = {"Error", "Street gang related", "Sexual assault", "Instrumental", "Spousal attack", "Child abuse", "Other fam,express", "Oth known,express", "Stranger,express", "Other", "Mystery"}
     Public arrDomestic() As String = {"Other relationship", "Man Kkills woman", "Woman kills man", "Homosexual couple-female", "Homosexual couple-male"}
     Public arrRelation() As String = {"Error", "Spouse", "Child/parent", "Other family", "Friends", "Acquaintances", "Rival gang", "Business/work", "Illegal business", "Other", "Stranger", "Mystery"}
     Public arrPlace() As String = {"Error", "Home", "Hotel", "Indoor", "Tavern", "Indoor public", "Vehicle", "Public transportation", "Street", "Outdoor,other"}
     Public arrORecord() As String = {"Error", "Record, Other", "Record, Violent", "error", "error", "error", "error", "error", "Not coded in '65", "Missing"}
-    ''' <summary>
-    ''' Sized to 1000 so the codes 98, 99 and 999 set in setAgeRace are valid indices. Every slot
-    ''' that is not set holds Nothing.
-    ''' </summary>
     Public arrSexRace(1000) As String
-    ''' <summary>
-    ''' Takes codes 0 to 1001, but SetAgeRanges gives text only to 0 to 18 and 99.
-    ''' </summary>
     Public AgeRange(1001) As String
     Enum MapColors
         'COLORS REFERENCE FOR SYMBOLOGY WITH FLEXGRID 
@@ -83,10 +50,6 @@ Module Lookup
         WarningGrey
 
     End Enum
-    ''' <summary>
-    ''' Each value is one above the matching arrWeekDays index: Sunday 1 reads index 0, Saturday 7
-    ''' reads index 6 and Missing 9 reads index 8.
-    ''' </summary>
     Enum WeekDays
         Sunday = 1
         Monday
@@ -97,10 +60,6 @@ Module Lookup
         Saturday
         Missing = 9
     End Enum
-    ''' <summary>
-    ''' intRGB must have at least three elements. The components go in R, G, B order, each from 0 to
-    ''' 255.
-    ''' </summary>
     Public Sub GetRGB(ByRef oColor As Color, ByRef intRGB() As Integer)
         intRGB(0) = oColor.R
         intRGB(1) = oColor.G
@@ -111,11 +70,6 @@ Module Lookup
         IntType
         DblType
     End Enum
-    ''' <summary>
-    ''' Only a DBNull value is replaced. Anything else, including Nothing, comes back unchanged.
-    ''' Leaving out ObjectType means StrType (0), so DBNull becomes "". For example,
-    ''' CheckDBNull(DBNull.Value, enumObjectType.IntType) returns 0.
-    ''' </summary>
     Public Function CheckDBNull(ByVal obj As Object, Optional ByVal ObjectType As enumObjectType = enumObjectType.StrType)
         Dim ReturnObj As Object
         ReturnObj = obj
@@ -128,9 +82,6 @@ Module Lookup
         End If
         Return ReturnObj
     End Function
-    ''' <summary>
-    ''' Must run before arrSexRace is read. Until then every slot is Nothing.
-    ''' </summary>
     Public Sub setAgeRace()
         arrSexRace(0) = "Error"
         arrSexRace(1) = "Male-White"
@@ -145,9 +96,6 @@ Module Lookup
         arrSexRace(99) = "Female-unknown"
         arrSexRace(999) = "Missing"
     End Sub
-    ''' <summary>
-    ''' Must run before AgeRange is read. Until then every slot is Nothing.
-    ''' </summary>
     Public Sub SetAgeRanges()
         AgeRange(0) = "error"
         AgeRange(1) = "Under 5 years"
@@ -170,10 +118,6 @@ Module Lookup
         AgeRange(18) = "85 years and older"
         AgeRange(99) = "Missing"
     End Sub
-    ''' <summary>
-    ''' Some names keep trailing spaces (Lincoln Park, Dunning and others), so an exact text
-    ''' comparison against these entries has to include the spaces.
-    ''' </summary>
     Public Sub SetCommunityAreas()
         arrCommunityArea(0) = "Error"
         arrCommunityArea(1) = "Rogers Park"
@@ -256,9 +200,6 @@ Module Lookup
         arrCommunityArea(99) = "Missing"
 
     End Sub
-    ''' <summary>
-    ''' Must run before intColors is used. Until then every entry is 0, which RGB reads as black.
-    ''' </summary>
     Public Sub SetupDomaincolors()
         ' Each index here matches the MapColors member with the same position (0 RedIntense, 4
         ' White, 5 Black, 21 WarningRed to 26 WarningGrey), so reordering that enum breaks the

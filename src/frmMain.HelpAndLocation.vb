@@ -30,9 +30,6 @@ Partial Public Class frmMain
         MsgBox(strReferences, MsgBoxStyle.Information, "References")
     End Sub
 
-    ''' <summary>
-    ''' Before any selection runs, strSqlLast is Nothing and the message box is empty.
-    ''' </summary>
     Private Sub SeeLastSelectionCodesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SeeLastSelectionCodesToolStripMenuItem.Click
         'show the activiated codes of the last selection
         MsgBox(strSqlLast)

@@ -55,14 +55,11 @@ Partial Public Class frmMain
     End Sub
     'get current list of historical marker events
     Private Sub GetHistoricalEvents()
-        ' Late bound through Object, so the property names are checked only at run time and a
-        ' misspelled one throws there.
         Dim oCurrentEvent As Object = New Classes.HistoricalEvent()
         oCurrentEvent.day = 1
         oCurrentEvent.month = 1
         oCurrentEvent.year = 65
         oCurrentEvent.eventdesc = "Demo Event"
-        ' oHistoricalEvent must already hold a Collection. If it is Nothing, Add throws.
         oHistoricalEvent.Add(oCurrentEvent)
     End Sub
     Private Sub ShowNeighborhoodNames()
@@ -83,8 +80,6 @@ Partial Public Class frmMain
             ' the centre of the area.
             xPnt = sfNeighborhoods.Shape(intI).Point(0).x
             yPnt = sfNeighborhoods.Shape(intI).Point(0).y
-            ' Checked and Indeterminate both convert to True, so only Unchecked turns label
-            ' scaling off.
             If NamesToolStripMenuItem3.CheckState Then
                 AxMap1.set_LayerLabelsScale(MapPrefs.hndNeighborhoods, True)
             Else
@@ -123,8 +118,6 @@ Partial Public Class frmMain
                     Dim xPnt, yPnt As Double
                     xPnt = shp.Shape(intI).Point(0).x
                     yPnt = shp.Shape(intI).Point(0).y
-                    ' CBool follows the same rule: any state but Unchecked scales labels with the
-                    ' zoom.
                     AxMap1.set_LayerLabelsScale(intHandle, CBool(AdjustToolStripMenuItem.CheckState))
                     AxMap1.AddLabel(intHandle, label, _Color, xPnt, yPnt, MapWinGIS.tkHJustification.hjCenter)
                     AxMap1.LayerFont(intHandle, "Arial", 8)

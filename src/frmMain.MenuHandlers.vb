@@ -87,8 +87,6 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub SetNewOpacity()
-        ' VB's / is floating-point division, so a slider value of 75 becomes 0.75 rather than the
-        ' 0 that integer division would give.
         AxMap1.set_ShapeLayerFillTransparency(intNewTransparencyHandle, CSng(trkopacity.Value / 100))
         SetAllTransParency()
         ' The handle is reset once the value is applied. Every menu item sets a fresh handle

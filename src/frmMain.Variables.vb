@@ -36,10 +36,6 @@ Partial Public Class frmMain
 
     ' ***************************  Integer Arrays  **********************************
     Public arrUsedblock(9999) As Integer
-    ''' <summary>
-    ''' Upper bound 9999 gives 10,000 slots, indexes 0 through 9999, matching arrUsedblock; an index
-    ''' of 10000 or more throws IndexOutOfRangeException.
-    ''' </summary>
     Public arrUsedBlockR(9999) As Boolean
 
     ' ***************************  Strings  *****************************************
@@ -68,10 +64,6 @@ Partial Public Class frmMain
 
     ' ***************************  Current Row  ***************************************
     Public intRow As Integer = 0
-    ''' <summary>
-    ''' Declared as Object, so with Option Strict Off any arithmetic on it is late-bound and
-    ''' resolved at run time.
-    ''' </summary>
     Public intAnimCounter As Object = 0
 
     ' ***************************  Other Classes   ***********************************
@@ -95,10 +87,6 @@ Partial Public Class frmMain
     Private gEventLat As Double = 0
     Private gEventArea As Integer = 0
 
-    ''' <summary>
-    ''' The form's controls exist only after InitializeComponent runs, so no control may be touched
-    ''' before it. Field initializers above have already run by then.
-    ''' </summary>
     Public Sub New()
         InitializeComponent()
     End Sub
@@ -106,13 +94,9 @@ Partial Public Class frmMain
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-        ' components stays Nothing when the designer adds no components. Managed objects are
-        ' released only when disposing is True, not during finalization.
         If disposing AndAlso components IsNot Nothing Then
             components.Dispose()
         End If
-        ' Always called, even when there are no components, so the base form can release its
-        ' window handle and child controls.
         MyBase.Dispose(disposing)
     End Sub
 

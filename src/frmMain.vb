@@ -57,44 +57,22 @@ Partial Public Class frmMain
     Friend WithEvents Button16 As System.Windows.Forms.Button
     Friend WithEvents chkShowEventNbrs As System.Windows.Forms.CheckBox
 
-    ''' <summary>
-    ''' MapWinGIS Shapefile objects are COM objects and are Nothing until created.
-    ''' </summary>
     Private myShapefile As MapWinGIS.Shapefile
     Public strSqlLast As String
 
     Private LDayofWeek As Lookup.WeekDays
-    ''' <summary>
-    ''' Declared As Object, so every numeric use needs an explicit conversion under Option Strict
-    ''' On. It is Nothing until first assigned, and CInt(Nothing) gives 0, so an unset value cannot
-    ''' be told apart from a stored 0 after conversion.
-    ''' </summary>
     Private intlastcensusselection As Object
 
-    ''' <summary>
-    ''' These colors are kept as Integer rather than Color, so a Color must be converted explicitly
-    ''' before it is stored here. For example, Color.ToArgb of opaque red gives -65536, because the
-    ''' alpha byte sets the sign bit. All of them start at 0 until assigned.
-    ''' </summary>
     Private RaceColorWhite As Integer
     Private RaceColorBlack As Integer
     Private RaceColorLatino As Integer
     Private RaceColorOther As Integer
     Private RaceColorMissing As Integer
 
-    ''' <summary>
-    ''' Same Integer color rules as the race colors above.
-    ''' </summary>
     Private GenderColorFemale As Integer
     Private GenderColorMale As Integer
     Private GenderColorMissing As Integer
 
-    ''' <summary>
-    ''' Parameters default to ByVal, which matches the Win32 signature: it takes every argument by
-    ''' value. The IntPtr handles keep the declaration correct in both 32-bit and 64-bit processes.
-    ''' The Boolean result is False when the copy fails. Both device contexts must stay valid for
-    ''' the whole call and be released by whatever code obtained them.
-    ''' </summary>
     Private Declare Function BitBlt Lib "gdi32.dll" (hdcDest As IntPtr,
         nXDest As Integer, nYDest As Integer, nWidth As Integer,
         nHeight As Integer, hdcSrc As IntPtr, nXSrc As Integer,
@@ -105,16 +83,8 @@ Partial Public Class frmMain
 
     Public intChunkCounter As Integer
 
-    ''' <summary>
-    ''' The adapters and data sets are Nothing until created. OleDbDataAdapter.Fill opens a closed
-    ''' connection and closes it again afterwards, but leaves an already open connection open.
-    ''' </summary>
     Public da As OleDbDataAdapter
     Public daCoords As OleDbDataAdapter
-    ''' <summary>
-    ''' Both start at 0. DataTable rows are indexed from 0 to Rows.Count - 1, so a table of 25 rows
-    ''' takes indexes 0 to 24.
-    ''' </summary>
     Public maxrows As Integer
 
 
